@@ -1,0 +1,56 @@
+Partial Class PrintFormEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents TextControlPrintFormEdit As TXTextControl.TextControl
+    Friend WithEvents ToolStripPrintFormEdit As System.Windows.Forms.ToolStrip
+    Friend WithEvents SpeichernToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DruckenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KopierenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EinfügenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UndoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RedoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PageBreakToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ContextMenuText As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents KopierenKontextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusschneidenKontextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinfügenKontextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontDialogToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TableToolStripDropDownButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents EinfügenTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabelleEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpalteLinksEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpalteRechtsEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeileObenEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeileUntenEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschenTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabelleLöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpalteLöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeileLöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EigenschaftenTabelleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GrafikToolStripDropDownButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents BildEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EigenschaftenBildToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonBarPrintFormEdit As TXTextControl.ButtonBar
+    Friend WithEvents RulerBarVerticalPrintFormEdit As TXTextControl.RulerBar
+    Friend WithEvents StatusBar1 As TXTextControl.StatusBar
+    Friend WithEvents RulerBarHorizontalPrintFormEdit As TXTextControl.RulerBar
+    Friend WithEvents SeiteEinrichtenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SpeichernAsToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextMenuImage As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents KopierenBildToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusschneidenBildToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinfügenBildToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EigenschaftenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AbsatzDialogToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabDialogToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NumberDialogToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZellenVerbindenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
