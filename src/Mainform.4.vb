@@ -13,9 +13,7 @@ Partial Public Class Mainform
     '  1. Gebäudedaten
     Me.TextBoxProjektName.Text = myStartkonfig.Projektname
     Me.TextBoxProjektVariante.Text = myStartkonfig.Projektvariante
-    ' The date text is parsed with the current culture, so the stored date must be written in a
-    ' form that culture reads.
-    Me.DateTimePickerEstellt.Text = myStartkonfig.Erstelldatum
+    Me.DateTimePickerEstellt.Value = myStartkonfig.Erstelldatum
     ' CType of Nothing gives Nothing and clears the picture. Any object that is not an Image
     ' throws InvalidCastException.
     Me.PictureBoxObjektBild.Image = CType(myStartkonfig.Projektbild, System.Drawing.Image)

@@ -17,9 +17,7 @@ Partial Public Class Mainform
 
         TextBoxProjektName.Text = myProjektkonfig.Projektname
         TextBoxProjektVariante.Text = myProjektkonfig.Projektvariante
-        ' An empty text resets the picker to the current date; any other text is parsed with the
-        ' current culture.
-        DateTimePickerEstellt.Text = myProjektkonfig.Erstelldatum
+        DateTimePickerEstellt.Value = myProjektkonfig.Erstelldatum
         PictureBoxObjektBild.Image = myProjektkonfig.Projektbild
 
         TextBoxObjektStrasse.Text = myProjektkonfig.Objektstrasse

@@ -310,6 +310,30 @@ Partial Public Class Mainform
         End If
     End Sub
 
+    ' Hält den Projektstand fest, wie er gespeichert würde.
+    Private Function Projektstand() As String
+        Projekt_Einstellung_sichern()
+        Using ms As New MemoryStream()
+            Dim myFormatter As New BinaryFormatter()
+            myFormatter.Serialize(ms, myProjektkonfig)
+            Return Convert.ToBase64String(ms.ToArray())
+        End Using
+    End Function
+
+    Private Sub Startwerte_einfangen()
+        StartWerte = Projektstand()
+        Unterschied = "nein"
+    End Sub
+
+    Private Sub Änderung_feststellen()
+        EndWerte = Projektstand()
+        If EndWerte = StartWerte Then
+            Unterschied = "nein"
+        Else
+            Unterschied = "ja"
+        End If
+    End Sub
+
 
 #End Region
 
