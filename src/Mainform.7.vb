@@ -94,7 +94,7 @@ Partial Public Class Mainform
             sw.Close()
             sFile = sTempFile
         End If
-        Dim sDir As String = Nothing
+        Dim sDir As String = ""
         lRet = FindExecutable(sFile, sDir, sBuff)
         sBuff = sBuff.Trim()
         ' The temp file is deleted whether or not a program was found.

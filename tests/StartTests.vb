@@ -7,9 +7,9 @@ Public Class StartTests
                    Assert.Equal("Energieprofil Light (eingeschränkte Version)", f.Text)
                    Assert.Equal(8, f.TabControl1.TabPages.Count)
                    Assert.NotNull(f.Menu)
-                   Dim qh As Double
-                   Assert.True(Double.TryParse(f.LabelBauteilQhWert.Text, qh), f.LabelBauteilQhWert.Text)
-                   Assert.True(qh > 0)
+                   ' "181,0 kWh/m²": a figure computed from the default project.
+                   Dim qh = Double.Parse(f.LabelBauteilQhWert.Text.Split(" "c)(0))
+                   Assert.InRange(qh, 1.0, 1000.0)
                End Sub)
     End Sub
 
