@@ -61,6 +61,9 @@ Partial Public Class Mainform
         TrackBarGebäudeKeller.Value = myProjektkonfig.Keller
         NumericUpDownKellerTeilbeheizung.Value = myProjektkonfig.Kellerteilbeheizung
 
+        ' Set before the areas: with statistical areas still on, each area assignment would recalculate
+        ' and overwrite the areas loaded before it.
+        CheckBoxBauteilflächeIwu.Checked = myProjektkonfig.IWUVerfahren
         NumFDFläche.Value = myProjektkonfig.Flachdachfläche
         ComboBoxFDKonstruktion.SelectedIndex = myProjektkonfig.Flachdachkonstruktion
         ComboBoxFDUWertTypologie.SelectedIndex = myProjektkonfig.Flachdachtypologie
@@ -113,8 +116,6 @@ Partial Public Class Mainform
         NumFEFläche.Value = myProjektkonfig.Fensterfläche
         ComboBoxFEKonstruktion.SelectedIndex = myProjektkonfig.Fensterkonstruktion
         NumericUpDownFEUWert.Value = myProjektkonfig.Fensteruwert
-
-        CheckBoxBauteilflächeIwu.Checked = myProjektkonfig.IWUVerfahren
 
         ' Current heating and hot-water systems are loaded first; the same fields with the mod_
         ' prefix fill the planned-modernisation controls below.

@@ -708,11 +708,7 @@ Partial Public Class Mainform
     End Sub
 
 
-    ''' <summary>
-    ''' This handler reacts to MouseUp, not ValueChanged, so a value typed into the field does not
-    ''' recalculate on its own.
-    ''' </summary>
-    Private Sub NumGrunddatenWohnfläche_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumGrunddatenWohnfläche.MouseUp
+    Private Sub NumGrunddatenWohnfläche_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumGrunddatenWohnfläche.ValueChanged
 
         Call Berechnung_starten()
 
