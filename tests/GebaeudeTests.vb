@@ -89,16 +89,17 @@ Public Class GebaeudeTests
     <Fact>
     Public Sub Objektbild_wird_geladen_und_geloescht()
         Dim f = Ui.Hauptfenster()
-        For Each art In {Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Png, Imaging.ImageFormat.Gif}
-            Dim pfad = Path.Combine(Path.GetTempPath(), "objektbild." & If(art Is Imaging.ImageFormat.Jpeg, "jpg", art.ToString().ToLower()))
-            Using b As New Bitmap(500, 300)
-                b.Save(pfad, art)
+        Dim arten = {Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Png, Imaging.ImageFormat.Gif}
+        For i = 0 To 2
+            Dim pfad = Path.Combine(Path.GetTempPath(), "objektbild." & {"jpg", "png", "gif"}(i))
+            Using b As New Bitmap(500, 200 + 100 * i)
+                b.Save(pfad, arten(i))
             End Using
             Ui.Answer(Datei(pfad))
             ' The picture is scaled to a width of 250, keeping its aspect ratio.
             Ui.Run(Sub()
                        f.ButtonObjektBild.PerformClick()
-                       Assert.Equal(New Size(250, 150), f.PictureBoxObjektBild.Image.Size)
+                       Assert.Equal(New Size(250, 100 + 50 * i), f.PictureBoxObjektBild.Image.Size)
                    End Sub)
             File.Delete(pfad)
         Next
