@@ -750,6 +750,8 @@ Partial Public Class Mainform
         open_dialog.InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)
         open_dialog.Filter = "Richtext (*.csv)|*.csv"
         open_dialog.FilterIndex = 1
+        ' Startwerte des neuen Projekts, auch wenn der Import abgebrochen oder abgewiesen wird
+        Startwerte_einfangen()
 
         If (open_dialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim Pfad = System.IO.Path.GetExtension(open_dialog.FileName)

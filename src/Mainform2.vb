@@ -423,7 +423,10 @@ Partial Public Class Mainform
 
     End Sub
 
-    Private Sub MainForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub MainForm_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ' Von Application.Exit ausgelöst (Beenden, unten): ohne erneute Nachfrage schließen
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
 
         ' Hinweisboxen vor Programsende
 
@@ -509,6 +512,7 @@ Partial Public Class Mainform
 
             Call Start_Einstellung_laden()
             Call show_Berechnungsmodus()
+            Call Startwerte_einfangen()
 
         Else
 
@@ -531,11 +535,13 @@ Partial Public Class Mainform
 
                     Call Start_Einstellung_laden()
                     Call show_Berechnungsmodus()
+                    Call Startwerte_einfangen()
 
                 ElseIf myDialog = Windows.Forms.DialogResult.No Then
 
                     Call Start_Einstellung_laden()
                     Call show_Berechnungsmodus()
+                    Call Startwerte_einfangen()
 
 
                 End If
@@ -550,11 +556,13 @@ Partial Public Class Mainform
                     Call Dialog_Datei_speichern_unter()
                     Call Start_Einstellung_laden()
                     Call show_Berechnungsmodus()
+                    Call Startwerte_einfangen()
 
                 ElseIf myDialog = Windows.Forms.DialogResult.No Then
 
                     Call Start_Einstellung_laden()
                     Call show_Berechnungsmodus()
+                    Call Startwerte_einfangen()
 
                 End If
 
@@ -648,15 +656,15 @@ Partial Public Class Mainform
             myBinaryFormatter.Serialize(myStream, myProjektkonfig)
             myStream.Close()
 
+            ' Startwerte_einfangen
+
+            Call Startwerte_einfangen()
+
         Else
 
             ' Speichern unter
 
             Call Dialog_Datei_speichern_unter()
-
-            ' Startwerte_einfangen
-
-            Call Startwerte_einfangen()
 
         End If
     End Sub

@@ -288,6 +288,7 @@ Partial Public Class Mainform
         saveFileDialog1.RestoreDirectory = True
         saveFileDialog1.Title = "Projekt speichern unter"
         saveFileDialog1.FileName = "unbenannt.eda"
+        Me.strExitName = ""
 
         If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             myStream = saveFileDialog1.OpenFile()

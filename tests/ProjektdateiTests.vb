@@ -1,0 +1,170 @@
+Imports System.Reflection
+
+Public Class ProjektdateiTests
+
+    Private Const Frage As String = "Änderungen am aktuellen Projekt speichern"
+
+    ''' <summary>Answers Mono's file dialog (CommonDialog.DialogForm) with the given file name.</summary>
+    Friend Shared Function Datei(ByVal pfad As String) As Func(Of Form, Boolean)
+        Return Function(form)
+                   Dim owner = form.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   If owner Is Nothing Then Return False
+                   Dim dialog = owner.GetValue(form)
+                   Dim feld = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                   CType(feld("fileNameComboBox"), ComboBox).Text = pfad
+                   CType(feld("openSaveButton"), Button).PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Datei › Neues Projekt, a change prompt answered No; on the UI thread.</summary>
+    Friend Shared Sub Neu(ByVal f As Energieprofil.Mainform)
+        Ui.Answer(DialogResult.No)
+        f.MenuItemNeu.PerformClick()
+        Ui.Reset()
+    End Sub
+
+    Private Shared Function Feld(ByVal f As Object, ByVal name As String) As Object
+        Return GetType(Energieprofil.Mainform).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Private Shared Function TempDatei(ByVal endung As String) As String
+        Return Path.Combine(Path.GetTempPath(), "energieprofil-" & Guid.NewGuid().ToString("N") & endung)
+    End Function
+
+    <Fact>
+    Public Sub Speichern_und_Oeffnen_stellen_das_Projekt_berechnet_wieder_her()
+        Dim f = Ui.Hauptfenster()
+        Dim pfad = TempDatei(".eda")
+        Try
+            Ui.Run(Sub()
+                       Neu(f)
+                       Dim qhStandard = f.LabelBauteilQhWert.Text
+                       f.TextBoxProjektName.Text = "Testhaus"
+                       f.TrackBarGebäudeTyp.Value = f.TrackBarGebäudeTyp.Maximum
+                       Ui.Answer(Datei(pfad))
+                       f.MenuItemSpeicherunter.PerformClick()
+                       Assert.Equal(pfad, f.strFileName)
+                       ' Speichern writes to the same file and counts as saved.
+                       f.NumGrunddatenBaujahr.Value = 1965
+                       f.MenuItemSpeichern.PerformClick()
+                       Dim qh = f.LabelBauteilQhWert.Text
+                       Assert.NotEqual(qhStandard, qh)
+                       f.MenuItemNeu.PerformClick()
+                       f.MenuItemNeu.PerformClick()
+                       Assert.Equal(qhStandard, f.LabelBauteilQhWert.Text)
+                       Ui.Answer(Datei(pfad))
+                       f.MenuItemÖffnen.PerformClick()
+                       Assert.Empty(Ui.Shown)
+                       Assert.Equal("Testhaus", f.TextBoxProjektName.Text)
+                       Assert.Equal(1965D, f.NumGrunddatenBaujahr.Value)
+                       Assert.Equal(qh, f.LabelBauteilQhWert.Text)
+                       ' Every field as saved: the project read back from the controls is the file.
+                       Assert.Equal(Convert.ToBase64String(File.ReadAllBytes(pfad)), Feld(f, "StartWerte"))
+                       f.MenuItemNeu.PerformClick()
+                       f.MenuItemNeu.PerformClick()
+                       Assert.Empty(Ui.Shown)
+                       ' A new project, changed, closed, saving chosen, the save dialog cancelled: the window stays.
+                       f.TextBoxProjektName.Text = "Ungespeichert"
+                       Ui.Answer(DialogResult.Yes)
+                       Ui.Answer(DialogResult.Cancel)
+                       f.Close()
+                       Assert.True(f.Visible)
+                       Assert.Equal({Frage & ", bevor die Anwendung beendet wird?"}, Ui.Shown)
+                       Neu(f)
+                   End Sub)
+        Finally
+            File.Delete(pfad)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Nur_ein_geaendertes_Projekt_fragt_und_Abbrechen_behaelt_es()
+        Dim f = Ui.Hauptfenster()
+        Ui.Run(Sub()
+                   Neu(f)
+                   f.MenuItemNeu.PerformClick()
+                   Assert.Empty(Ui.Shown)
+                   f.TextBoxProjektName.Text = "Geändert"
+                   For Each menü In {f.MenuItemNeu, f.MenuItemÖffnen, f.MenuItemBeenden}
+                       Ui.Answer(DialogResult.Cancel)
+                       menü.PerformClick()
+                   Next
+                   Assert.Equal(3, Ui.Shown.Where(Function(t) t.StartsWith(Frage)).Count())
+                   Ui.Reset()
+                   Ui.Answer(DialogResult.Cancel)
+                   f.Close()
+                   Assert.Equal({Frage & ", bevor die Anwendung beendet wird?"}, Ui.Shown)
+                   Assert.True(f.Visible)
+                   Assert.Equal("Geändert", f.TextBoxProjektName.Text)
+                   Neu(f)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Kommandozeile_oeffnet_die_Projektdatei_beim_Start()
+        Dim f = Ui.Hauptfenster()
+        Dim pfad = TempDatei(".eda")
+        Dim befehlszeile = GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).
+            GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Try
+            Ui.Run(Sub()
+                       Neu(f)
+                       f.TextBoxProjektName.Text = "Kommandozeile"
+                       Ui.Answer(Datei(pfad))
+                       f.MenuItemSpeicherunter.PerformClick()
+                       Neu(f)
+                       ' The program's start with "Energieprofil.exe <pfad>": the command line, then Load.
+                       befehlszeile.SetValue(Energieprofil.My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({pfad}))
+                       GetType(Energieprofil.Mainform).GetMethod("MainForm_Load", BindingFlags.NonPublic Or BindingFlags.Instance).
+                           Invoke(f, {f, EventArgs.Empty})
+                       Assert.Equal("Kommandozeile", f.TextBoxProjektName.Text)
+                       Assert.Equal(pfad, f.strFileName)
+                       Assert.Equal(Convert.ToBase64String(File.ReadAllBytes(pfad)), Feld(f, "StartWerte"))
+                       f.MenuItemNeu.PerformClick()
+                       Assert.Empty(Ui.Shown)
+                   End Sub)
+        Finally
+            Ui.Run(Sub() befehlszeile.SetValue(Energieprofil.My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({})))
+            File.Delete(pfad)
+        End Try
+    End Sub
+
+    ''' <summary>Ends the program in a fresh application domain (its own default forms and UI thread).</summary>
+    Private Shared Function Beendet(ByVal ablauf As CrossAppDomainDelegate) As String
+        Dim domäne = AppDomain.CreateDomain("Beenden", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domäne.DoCallBack(ablauf)
+            Return CStr(domäne.GetData("ergebnis"))
+        Finally
+            AppDomain.Unload(domäne)
+        End Try
+    End Function
+
+    Private Shared Sub BeendenOhneAenderung()
+        Dim f = Ui.Hauptfenster()
+        Dim zu = Ui.Run(Function()
+                            f.MenuItemBeenden.PerformClick()
+                            Return f.IsDisposed
+                        End Function)
+        AppDomain.CurrentDomain.SetData("ergebnis", zu & " " & String.Join("|", Ui.Shown))
+    End Sub
+
+    Private Shared Sub SchliessenNachAenderung()
+        Dim f = Ui.Hauptfenster()
+        Dim zu = Ui.Run(Function()
+                            f.TextBoxProjektName.Text = "Geändert"
+                            Ui.Answer(DialogResult.No)
+                            f.Close()
+                            Return f.IsDisposed
+                        End Function)
+        AppDomain.CurrentDomain.SetData("ergebnis", zu & " " & String.Join("|", Ui.Shown))
+    End Sub
+
+    <Fact>
+    Public Sub Beenden_und_Schliessen_beenden_das_Programm()
+        Assert.Equal("True ", Beendet(AddressOf BeendenOhneAenderung))
+        Assert.Equal("True " & Frage & ", bevor die Anwendung beendet wird?", Beendet(AddressOf SchliessenNachAenderung))
+    End Sub
+
+End Class
