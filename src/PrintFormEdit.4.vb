@@ -84,7 +84,7 @@ Partial Public Class PrintFormEdit
     End Sub
 
     ''' <summary>
-    ''' Works on the current selection text of the header or footer, not on its whole text. With
+    ''' Works on the whole text of the header or footer, selected before each search. With
     ''' ignoreCase False there is no branch, so nothing is replaced. Caret and focus are not
     ''' touched.
     ''' </summary>
@@ -92,7 +92,9 @@ Partial Public Class PrintFormEdit
         Dim index As New Integer()
         If ignoreCase Then
             Do
-                ' Only text inside the current selection counts as a hit.
+                ' Only text inside the selection counts as a hit, so all of the footer is selected.
+                Txtext.Selection.Start = 0
+                Txtext.Selection.Length = -1
                 index = Txtext.Selection.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
