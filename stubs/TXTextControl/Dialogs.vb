@@ -11,7 +11,6 @@ Namespace TXTextControl
         Friend Function Number(ByVal value As Decimal, ByVal maximum As Decimal) As NumericUpDown
             Return New NumericUpDown With {.Maximum = maximum, .Value = Math.Max(0D, Math.Min(value, maximum))}
         End Function
-
         ''' <summary>A dialog of labelled fields (label, control, label, control, ...) with OK and Abbrechen.</summary>
         Friend Function Ask(ByVal owner As Control, ByVal title As String, ByVal ParamArray fields As Object()) As Boolean
             Dim rows As Integer = fields.Length \ 2
@@ -32,7 +31,6 @@ Namespace TXTextControl
                 Return f.ShowDialog(owner.FindForm()) = DialogResult.OK
             End Using
         End Function
-
         ''' <summary>The find (or find and replace) window; it stays open beside the document.</summary>
         Friend Sub Open(ByVal tc As TextControl, ByVal replace As Boolean)
             Dim f As New Form With {.Text = If(replace, "Ersetzen", "Suchen"), .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.CenterParent,

@@ -22,7 +22,6 @@ Namespace TXTextControl
 
     Friend Module Pages
         Private Const FontSize As Single = 10, LineHeight As Single = 12.5F, TabWidth As Single = 35.4F
-
         Friend Function Layout(ByVal tc As TextControl) As List(Of List(Of PageItem))
             Dim pages As New List(Of List(Of PageItem))
             Dim pw As Single = tc.PageSize.Width * 0.72F, ph As Single = tc.PageSize.Height * 0.72F
@@ -32,7 +31,9 @@ Namespace TXTextControl
             Dim y As Single
             Using bmp As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(bmp), f As New Font("Arial", FontSize, GraphicsUnit.Point)
                 g.PageUnit = GraphicsUnit.Point
-                Dim measure As Func(Of String, Single) = Function(s) g.MeasureString(s, f, PointF.Empty, StringFormat.GenericTypographic).Width
+                Dim format As New StringFormat(StringFormat.GenericTypographic)
+                format.FormatFlags = format.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
+                Dim measure As Func(Of String, Single) = Function(s) g.MeasureString(s, f, PointF.Empty, format).Width
                 Dim footer As List(Of List(Of PageItem)) = Nothing
                 If tc.Footer IsNot Nothing Then footer = WrapLines(tc, tc.Footer.Text, width, measure)
                 Dim newPage As Action =
@@ -87,7 +88,6 @@ Namespace TXTextControl
             End Using
             Return pages
         End Function
-
         Private Function LineHeightOf(ByVal line As List(Of PageItem)) As Single
             Dim h As Single = LineHeight
             For Each item As PageItem In line
@@ -95,7 +95,6 @@ Namespace TXTextControl
             Next
             Return h
         End Function
-
         Private Function Height(ByVal lines As List(Of List(Of PageItem))) As Single
             Dim h As Single = 0
             For Each line As List(Of PageItem) In lines
@@ -103,7 +102,6 @@ Namespace TXTextControl
             Next
             Return h
         End Function
-
         ''' <summary>Puts a laid-out line on the page at (x, y); images sit on the line's foot.</summary>
         Private Sub Place(ByVal page As List(Of PageItem), ByVal line As List(Of PageItem), ByVal x As Single, ByVal y As Single)
             Dim h As Single = LineHeightOf(line)
@@ -112,7 +110,6 @@ Namespace TXTextControl
                 page.Add(New PageItem With {.X = x + item.X, .Y = top, .W = item.W, .H = item.H, .Text = item.Text, .Picture = item.Picture})
             Next
         End Sub
-
         ''' <summary>Wraps one paragraph into lines of items with X relative to the line's start.</summary>
         Private Function WrapLines(ByVal tc As TextControl, ByVal para As String, ByVal width As Single, ByVal measure As Func(Of String, Single)) As List(Of List(Of PageItem))
             Dim lines As New List(Of List(Of PageItem))
@@ -145,8 +142,9 @@ Namespace TXTextControl
                     x = (Math.Floor(x / TabWidth) + 1) * TabWidth
                     If x > width Then flush()
                 ElseIf image IsNot Nothing Then
-                    Dim w As Single = image.Picture.Width * 72.0F / image.Picture.HorizontalResolution * image.Scale / 100
-                    Dim h As Single = image.Picture.Height * 72.0F / image.Picture.VerticalResolution * image.Scale / 100
+                    Dim dpi As Single = If(image.Picture.HorizontalResolution > 0, image.Picture.HorizontalResolution, 96)
+                    Dim w As Single = image.Picture.Width * 72.0F / dpi * image.Scale / 100
+                    Dim h As Single = image.Picture.Height * 72.0F / dpi * image.Scale / 100
                     If w > width Then
                         h = h * width / w
                         w = width
@@ -163,18 +161,22 @@ Namespace TXTextControl
                 Else
                     Dim w As Single = measure(token)
                     If x + measure(token.TrimEnd()) > width AndAlso x > 0 Then flush()
-                    line.Add(New PageItem With {.X = x, .W = w, .H = FontSize, .Text = token})
+                    Dim last As PageItem = If(line.Count > 0, line(line.Count - 1), Nothing)
+                    If last IsNot Nothing AndAlso last.Text IsNot Nothing AndAlso last.X + last.W = x Then
+                        last.Text &= token   ' one run of text per stretch of line, set in the font's own spacing
+                        last.W += w
+                    Else
+                        line.Add(New PageItem With {.X = x, .W = w, .H = FontSize, .Text = token})
+                    End If
                     x += w
                 End If
             Next
             If line.Count > 0 OrElse lines.Count = 0 Then lines.Add(line)
             Return lines
         End Function
-
         Private Function N(ByVal value As Single) As String
             Return value.ToString("0.##", CultureInfo.InvariantCulture)
         End Function
-
         ''' <summary>The document as a PDF file (Helvetica, WinAnsiEncoding; images as JPEG).</summary>
         Friend Function Pdf(ByVal tc As TextControl) As Byte()
             Dim pages As List(Of List(Of PageItem)) = Layout(tc)
@@ -202,14 +204,7 @@ Namespace TXTextControl
                         content.Append("BT /F1 " & N(FontSize) & " Tf 1 0 0 1 " & N(item.X) & " " & N(ph - item.Y - FontSize * 0.8F) & " Tm (" & s & ") Tj ET" & vbLf)
                     End If
                 Next
-                Dim stream As Byte() = ansi.GetBytes(content.ToString())
-                Dim body As New MemoryStream()
-                Dim head As Byte() = ansi.GetBytes("<< /Length " & stream.Length & " >>" & vbLf & "stream" & vbLf)
-                body.Write(head, 0, head.Length)
-                body.Write(stream, 0, stream.Length)
-                Dim tail As Byte() = ansi.GetBytes(vbLf & "endstream")
-                body.Write(tail, 0, tail.Length)
-                objects.Add(body.ToArray())
+                objects.Add(StreamObject("", ansi.GetBytes(content.ToString()), ansi))
                 objects.Add(ansi.GetBytes("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & N(pw) & " " & N(ph) & "] /Resources << /Font << /F1 3 0 R >> /XObject << " & used.ToString() & ">> >> /Contents " & objects.Count & " 0 R >>"))
                 kids.Append(objects.Count & " 0 R ")
             Next
@@ -236,7 +231,6 @@ Namespace TXTextControl
             write("trailer" & vbLf & "<< /Size " & (objects.Count + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF" & vbLf)
             Return file.ToArray()
         End Function
-
         ''' <summary>An image XObject: the picture on white, as JPEG.</summary>
         Private Function Jpeg(ByVal picture As System.Drawing.Image, ByVal ansi As Encoding) As Byte()
             Dim data As New MemoryStream()
@@ -245,15 +239,18 @@ Namespace TXTextControl
                 g.DrawImage(picture, 0, 0, picture.Width, picture.Height)
                 flat.Save(data, Imaging.ImageFormat.Jpeg)
             End Using
+            Return StreamObject("/Type /XObject /Subtype /Image /Width " & picture.Width & " /Height " & picture.Height & " /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode ", data.ToArray(), ansi)
+        End Function
+
+        Private Function StreamObject(ByVal entries As String, ByVal data As Byte(), ByVal ansi As Encoding) As Byte()
             Dim body As New MemoryStream()
-            Dim head As Byte() = ansi.GetBytes("<< /Type /XObject /Subtype /Image /Width " & picture.Width & " /Height " & picture.Height & " /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode /Length " & data.Length & " >>" & vbLf & "stream" & vbLf)
-            body.Write(head, 0, head.Length)
-            body.Write(data.ToArray(), 0, CInt(data.Length))
+            Dim head As Byte() = ansi.GetBytes("<< " & entries & "/Length " & data.Length & " >>" & vbLf & "stream" & vbLf)
             Dim tail As Byte() = ansi.GetBytes(vbLf & "endstream")
+            body.Write(head, 0, head.Length)
+            body.Write(data, 0, data.Length)
             body.Write(tail, 0, tail.Length)
             Return body.ToArray()
         End Function
-
         ''' <summary>Prints the pages after the print dialog, on the printer chosen there.</summary>
         Friend Sub Print(ByVal tc As TextControl, ByVal docName As String)
             If PrinterSettings.InstalledPrinters.Count = 0 Then

@@ -30,11 +30,9 @@ Namespace TXTextControl
                     Return m.Value
                 End Function)
         End Function
-
         Private Function Unicode(ByVal code As Integer) As String
             Return "\u" & If(code > 32767, code - 65536, code).ToString(CultureInfo.InvariantCulture) & "?"
         End Function
-
         ''' <summary>Index of the brace closing the group that opens at start.</summary>
         Friend Function GroupEnd(ByVal s As String, ByVal start As Integer) As Integer
             Dim depth As Integer = 0
@@ -51,20 +49,16 @@ Namespace TXTextControl
             End While
             Throw New FormatException("Die RTF-Datei ist unvollständig.")
         End Function
-
         Private Function Twips(ByVal hundredths As Single) As String
             Return CInt(hundredths * 14.4F).ToString(CultureInfo.InvariantCulture)
         End Function
-
         ''' <summary>The document as RTF: for a file with pictures, for an undo step with image characters.</summary>
         Friend Function Export(ByVal tc As TextControl, ByVal forFile As Boolean) As String
             Dim text As String = tc.Text
             Dim rtf As String = Fix(tc.Rtf, text).Replace(ChrW(12), "\page ")
-            ' RichTextBox ends the last paragraph with \par, which would add an empty one on reading
-            If Not text.EndsWith(vbLf) Then
-                Dim last As Integer = rtf.LastIndexOf("\par")
-                If last > 0 AndAlso rtf.IndexOf("\par", last + 4) < 0 AndAlso rtf.Substring(last + 4).Trim().Trim("}"c).Trim() = "" Then rtf = rtf.Remove(last, 4)
-            End If
+            ' RichTextBox ends the last line with \par, which would add an empty paragraph on reading
+            Dim last As Integer = rtf.LastIndexOf("\par")
+            If last > 0 AndAlso rtf.Substring(last + 4).Trim().Trim("}"c).Trim() = "" Then rtf = rtf.Remove(last, 4)
             If forFile Then
                 rtf = Regex.Replace(rtf, "\\u(-?\d+)\?",
                     Function(m As Match)
@@ -83,7 +77,6 @@ Namespace TXTextControl
             If at < 0 Then at = rtf.LastIndexOf("}"c)
             Return rtf.Insert(at, head.ToString())
         End Function
-
         Private Function Picture(ByVal image As Image) As String
             Dim data As New MemoryStream()
             image.Picture.Save(data, Imaging.ImageFormat.Png)
@@ -97,7 +90,6 @@ Namespace TXTextControl
             Next
             Return hex.Append("}").ToString()
         End Function
-
         Private Function Escape(ByVal text As String) As String
             Dim sb As New StringBuilder
             For Each c As Char In text
@@ -111,7 +103,6 @@ Namespace TXTextControl
             Next
             Return sb.ToString()
         End Function
-
         ''' <summary>Loads RTF into the control: a whole document, or (whole = False) pasted at the selection.</summary>
         Friend Sub Import(ByVal tc As TextControl, ByVal rtf As String, ByVal whole As Boolean)
             If Not rtf.TrimStart().StartsWith("{\rtf") Then Throw New FormatException("Die Datei ist kein RTF-Dokument.")
@@ -153,7 +144,6 @@ Namespace TXTextControl
             rtf = Regex.Replace(rtf, "\\row(?![a-z])\s?", "\par ")
             If whole Then tc.Rtf = rtf Else tc.SelectedRtf = rtf
         End Sub
-
         ''' <summary>A picture group read as an image, or Nothing where the picture can't be read.</summary>
         Private Function ReadPicture(ByVal group As String) As Image
             Dim scale As Match = Regex.Match(group, "\\picscalex(\d+)")
@@ -176,7 +166,6 @@ Namespace TXTextControl
                 Return Nothing
             End Try
         End Function
-
         ''' <summary>The plain text of an RTF group (a footer).</summary>
         Friend Function PlainText(ByVal rtf As String) As String
             Dim at As Integer = rtf.IndexOf("{\*", 1)

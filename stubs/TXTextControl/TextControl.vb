@@ -17,24 +17,20 @@ Namespace TXTextControl
         Public Event Changed As EventHandler
         Public Event InputPositionChanged As EventHandler
         Public Event ImageRightClicked(ByVal sender As Object, ByVal e As ImageEventArgs)
-
         Friend ReadOnly ImageTable As New List(Of Image)
         Friend Footer As HeaderFooter
         Friend HeaderGroups As String = ""
         Friend TableBorder As Single = 0.5F
         Private ReadOnly pageSizeValue As New PageSize
         Private ReadOnly pageMarginsValue As New PageMargins
-
         Private ReadOnly undoStack As New Stack(Of String), redoStack As New Stack(Of String)
         Private stable As String
         Private inUnit, quiet, clipboardFilled As Boolean
         Private textMenu As ContextMenuStrip
-
         Public Sub New()
             HideSelection = False
             BackColor = Color.White
         End Sub
-
         Friend Shared Function Comparison(ByVal options As FindOptions) As StringComparison
             Return If((options And FindOptions.MatchCase) <> 0, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
         End Function
@@ -45,13 +41,11 @@ Namespace TXTextControl
                 Return pageSizeValue
             End Get
         End Property
-
         Public ReadOnly Property PageMargins As PageMargins
             Get
                 Return pageMarginsValue
             End Get
         End Property
-
         Public ReadOnly Property Selection As Selection
             Get
                 Return New Selection(Me)
@@ -63,9 +57,9 @@ Namespace TXTextControl
             End Get
         End Property
         Public ReadOnly Property Tables As New TableCollection(Me)
-        Public ReadOnly Property Sections As SectionCollection
+        Public ReadOnly Property Sections As Section
             Get
-                Return New SectionCollection(Me)
+                Return New Section(Me)
             End Get
         End Property
         Public ReadOnly Property InputPosition As InputPosition
@@ -73,7 +67,6 @@ Namespace TXTextControl
                 Return New InputPosition(Me)
             End Get
         End Property
-
         Public Property EditMode As EditMode
             Get
                 Return If([ReadOnly], EditMode.ReadAndSelect, EditMode.Edit)
@@ -83,7 +76,6 @@ Namespace TXTextControl
                 BackColor = Color.White
             End Set
         End Property
-
         ''' <summary>Whether control characters are shown; RichTextBox has no such view.</summary>
         Public Property ControlChars As Boolean
 
@@ -92,7 +84,13 @@ Namespace TXTextControl
             Me.Select(start, length)
             SelectedText = If(value, "")
         End Sub
-
+        ''' <summary>Replaces a range and keeps the caret on the text it stood at (table changes).</summary>
+        Friend Sub ReplaceKeepingCaret(ByVal start As Integer, ByVal length As Integer, ByVal value As String)
+            Dim caret As Integer = SelectionStart
+            ReplaceRange(start, length, value)
+            If start <= caret Then caret = Math.Max(start, caret + value.Length - length)
+            Me.Select(caret, 0)
+        End Sub
         Friend Function ImageCode(ByVal image As Image) As Integer
             Dim i As Integer = ImageTable.IndexOf(image)
             If i < 0 Then
@@ -102,36 +100,31 @@ Namespace TXTextControl
             End If
             Return &HE000 + i
         End Function
-
         Friend Function ImageOf(ByVal c As Char) As Image
             Dim i As Integer = AscW(c) - &HE000
             Return If(i >= 0 AndAlso i < ImageTable.Count, ImageTable(i), Nothing)
         End Function
-
         Friend Function ImageAt(ByVal pos As Integer) As Image
             If pos < 0 OrElse pos >= TextLength Then Return Nothing
             Return ImageOf(Text(pos))
         End Function
-
         ''' <summary>The place of a character in the document (from its top left), in twips.</summary>
         Friend Function DocumentPoint(ByVal pos As Integer) As Point
             Dim p0 As Point = GetPositionFromCharIndex(0), p As Point = GetPositionFromCharIndex(pos)
-            Dim tw As Single = Twips()
+            Dim tw As Single = 1440 / Dpi()
             Return New Point(CInt((p.X - p0.X) * tw), CInt((p.Y - p0.Y) * tw))
         End Function
-
-        Private Function Twips() As Single
+        Private Function Dpi() As Single
             Using g As Graphics = CreateGraphics()
-                Return 1440 / g.DpiX
+                Return g.DpiX
             End Using
         End Function
-
         ''' <summary>The scrolled-off part of the document (twips). Setting it brings the text at
         ''' that height to the top of the view.</summary>
         Public Property ScrollLocation As Point
             Get
                 Dim p0 As Point = GetPositionFromCharIndex(0)
-                Return New Point(CInt(-p0.X * Twips()), CInt(-p0.Y * Twips()))
+                Return New Point(CInt(-p0.X * 1440 / Dpi()), CInt(-p0.Y * 1440 / Dpi()))
             End Get
             Set(ByVal value As Point)
                 Dim lo As Integer = 0, hi As Integer = TextLength
@@ -147,17 +140,14 @@ Namespace TXTextControl
                 Me.Select(s, l)
             End Set
         End Property
-
         Public Overloads Function Find(ByVal searchText As String, ByVal start As Integer, ByVal options As FindOptions) As Integer
             Dim i As Integer = Text.IndexOf(searchText, Math.Max(0, Math.Min(start, TextLength)), Comparison(options))
             If i >= 0 Then Me.Select(i, searchText.Length)
             Return i
         End Function
-
         Public Overloads Sub Find()
             SearchDialog.Open(Me, False)
         End Sub
-
         Public Sub Replace()
             SearchDialog.Open(Me, True)
         End Sub
@@ -168,12 +158,10 @@ Namespace TXTextControl
             MyBase.OnTextChanged(e)
             NoteChange()
         End Sub
-
         Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
             MyBase.OnSelectionChanged(e)
             If Not quiet Then RaiseEvent InputPositionChanged(Me, EventArgs.Empty)
         End Sub
-
         ''' <summary>A change begins an undo step unless one is open; the step ends when the program is idle.</summary>
         Friend Sub NoteChange()
             If quiet Then Return
@@ -186,7 +174,6 @@ Namespace TXTextControl
             End If
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-
         Private Sub EndStep(ByVal sender As Object, ByVal e As EventArgs)
             RemoveHandler Application.Idle, AddressOf EndStep
             If inUnit Then
@@ -194,11 +181,9 @@ Namespace TXTextControl
                 stable = Snapshot()
             End If
         End Sub
-
         Private Function Snapshot() As String
             Return SelectionStart & ";" & RtfText.Export(Me, False)
         End Function
-
         Private Sub Restore(ByVal state As String)
             Dim cut As Integer = state.IndexOf(";"c)
             quiet = True
@@ -211,33 +196,28 @@ Namespace TXTextControl
             stable = state
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-
         Public Shadows ReadOnly Property CanUndo As Boolean
             Get
                 Return undoStack.Count > 0
             End Get
         End Property
-
         Public Shadows ReadOnly Property CanRedo As Boolean
             Get
                 Return redoStack.Count > 0
             End Get
         End Property
-
         Public Shadows Sub Undo()
             If [ReadOnly] OrElse undoStack.Count = 0 Then Return
             EndStep(Nothing, EventArgs.Empty)
             redoStack.Push(stable)
             Restore(undoStack.Pop())
         End Sub
-
         Public Shadows Sub Redo()
             If [ReadOnly] OrElse redoStack.Count = 0 Then Return
             EndStep(Nothing, EventArgs.Empty)
             undoStack.Push(stable)
             Restore(redoStack.Pop())
         End Sub
-
         Public Shadows Sub ClearUndo()
             RemoveHandler Application.Idle, AddressOf EndStep
             inUnit = False
@@ -245,7 +225,6 @@ Namespace TXTextControl
             redoStack.Clear()
             stable = Snapshot()
         End Sub
-
         Public Sub ResetContents()
             quiet = True
             Try
@@ -259,7 +238,6 @@ Namespace TXTextControl
             ClearUndo()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             RemoveHandler Application.Idle, AddressOf EndStep
             MyBase.Dispose(disposing)
@@ -272,14 +250,12 @@ Namespace TXTextControl
                 Return SelectionLength > 0
             End Get
         End Property
-
         ''' <summary>Asked on every change, so the clipboard is looked at only when the control gets the focus.</summary>
         Public ReadOnly Property CanPaste As Boolean
             Get
                 Return Not [ReadOnly] AndAlso clipboardFilled
             End Get
         End Property
-
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             Try
                 clipboardFilled = Clipboard.ContainsText()
@@ -288,7 +264,6 @@ Namespace TXTextControl
             End Try
             MyBase.OnGotFocus(e)
         End Sub
-
         Public Shadows Sub Copy()
             If SelectionLength = 0 Then Return
             Dim data As New DataObject()
@@ -297,13 +272,11 @@ Namespace TXTextControl
             Clipboard.SetDataObject(data, True)
             clipboardFilled = True
         End Sub
-
         Public Shadows Sub Cut()
             If [ReadOnly] OrElse SelectionLength = 0 Then Return
             Copy()
             SelectedText = ""
         End Sub
-
         Public Shadows Sub Paste()
             If [ReadOnly] Then Return
             Dim data As IDataObject = Clipboard.GetDataObject()
@@ -315,7 +288,6 @@ Namespace TXTextControl
                 SelectedText = CStr(data.GetData(DataFormats.UnicodeText))
             End If
         End Sub
-
         ''' <summary>The editing keys go through the control's own clipboard and undo.</summary>
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             Select Case keyData
@@ -328,7 +300,6 @@ Namespace TXTextControl
             End Select
             Return True
         End Function
-
         ''' <summary>A click on an image selects it; a right click there raises ImageRightClicked
         ''' instead of opening the text's context menu.</summary>
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
@@ -346,7 +317,6 @@ Namespace TXTextControl
             MyBase.OnMouseDown(e)
             If onImage Then Me.Select(i, 1)
         End Sub
-
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
             MyBase.OnMouseUp(e)
             If e.Button = MouseButtons.Right AndAlso Images.GetItem() IsNot Nothing Then RaiseEvent ImageRightClicked(Me, New ImageEventArgs())
@@ -357,7 +327,6 @@ Namespace TXTextControl
         Private Shared Function Filter(ByVal type As StreamType) As String
             Return If(type = StreamType.AdobePDF, "Adobe PDF (*.pdf)|*.pdf", "Richtext (*.rtf)|*.rtf")
         End Function
-
         Public Overloads Sub Load(ByVal fileName As String, ByVal streamType As StreamType)
             If streamType <> StreamType.RichTextFormat Then Throw New ArgumentException("Dieses Format kann nicht geladen werden.")
             Dim rtf As String = File.ReadAllText(fileName, Encoding.GetEncoding(28591))
@@ -372,13 +341,11 @@ Namespace TXTextControl
             ClearUndo()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-
         Public Overloads Sub Load(ByVal fileName As String, ByVal streamType As StreamType, ByVal settings As LoadSettings)
             Load(fileName, streamType)
             settings.LoadedFile = fileName
             settings.LoadedStreamType = streamType
         End Sub
-
         Public Overloads Function Load(ByVal streamType As StreamType, ByVal settings As LoadSettings) As DialogResult
             Using dlg As New OpenFileDialog With {.Filter = Filter(streamType)}
                 Dim result As DialogResult = dlg.ShowDialog(FindForm())
@@ -386,7 +353,6 @@ Namespace TXTextControl
                 Return result
             End Using
         End Function
-
         Public Overloads Sub Save(ByVal fileName As String, ByVal streamType As StreamType)
             If streamType = StreamType.AdobePDF Then
                 File.WriteAllBytes(fileName, Pages.Pdf(Me))
@@ -394,13 +360,11 @@ Namespace TXTextControl
                 File.WriteAllText(fileName, RtfText.Export(Me, True), Encoding.GetEncoding(28591))
             End If
         End Sub
-
         Public Overloads Sub Save(ByVal fileName As String, ByVal streamType As StreamType, ByVal settings As SaveSettings)
             Save(fileName, streamType)
             settings.SavedFile = fileName
             settings.SavedStreamType = streamType
         End Sub
-
         Public Overloads Function Save(ByVal streamType As StreamType, ByVal settings As SaveSettings) As DialogResult
             Using dlg As New SaveFileDialog With {.Filter = Filter(streamType)}
                 Dim result As DialogResult = dlg.ShowDialog(FindForm())
@@ -408,12 +372,10 @@ Namespace TXTextControl
                 Return result
             End Using
         End Function
-
         ''' <summary>Asks for the file name, then saves (AdobePDF: exports the pages as PDF).</summary>
         Public Overloads Sub Save(ByVal streamType As StreamType)
             Save(streamType, New SaveSettings())
         End Sub
-
         Public Sub Print(ByVal docName As String)
             Pages.Print(Me, docName)
         End Sub
@@ -428,19 +390,18 @@ Namespace TXTextControl
                 NoteChange()
             End Using
         End Sub
-
+        Private Shared ReadOnly Alignments As System.Windows.Forms.HorizontalAlignment() = {System.Windows.Forms.HorizontalAlignment.Left, System.Windows.Forms.HorizontalAlignment.Center, System.Windows.Forms.HorizontalAlignment.Right}
         Public Sub ParagraphFormatDialog()
             Dim align As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
             align.Items.AddRange(New Object() {"Links", "Zentriert", "Rechts"})
-            align.SelectedIndex = Array.IndexOf(New System.Windows.Forms.HorizontalAlignment() {System.Windows.Forms.HorizontalAlignment.Left, System.Windows.Forms.HorizontalAlignment.Center, System.Windows.Forms.HorizontalAlignment.Right}, SelectionAlignment)
+            align.SelectedIndex = Array.IndexOf(Alignments, SelectionAlignment)
             Dim left As NumericUpDown = SearchDialog.Number(ToMm(SelectionIndent), 200), right As NumericUpDown = SearchDialog.Number(ToMm(SelectionRightIndent), 200)
             If Not SearchDialog.Ask(Me, "Absatz", "Ausrichtung", align, "Einzug links (mm)", left, "Einzug rechts (mm)", right) Then Return
-            SelectionAlignment = New System.Windows.Forms.HorizontalAlignment() {System.Windows.Forms.HorizontalAlignment.Left, System.Windows.Forms.HorizontalAlignment.Center, System.Windows.Forms.HorizontalAlignment.Right}(Math.Max(0, align.SelectedIndex))
+            SelectionAlignment = Alignments(Math.Max(0, align.SelectedIndex))
             SelectionIndent = ToPixels(left.Value)
             SelectionRightIndent = ToPixels(right.Value)
             NoteChange()
         End Sub
-
         Public Sub TabDialog()
             Dim stops As New TextBox With {.Text = String.Join("; ", Array.ConvertAll(SelectionTabs, Function(p) ToMm(p).ToString()))}
             If Not SearchDialog.Ask(Me, "Tabulatoren", "Tabstopps (mm, mit ; getrennt)", stops) Then Return
@@ -453,7 +414,6 @@ Namespace TXTextControl
             SelectionTabs = list.ToArray()
             NoteChange()
         End Sub
-
         Public Sub ListFormatDialog()
             Dim bullets As New CheckBox With {.Checked = SelectionBullet}
             Dim indent As NumericUpDown = SearchDialog.Number(ToMm(BulletIndent), 100)
@@ -462,7 +422,6 @@ Namespace TXTextControl
             BulletIndent = ToPixels(indent.Value)
             NoteChange()
         End Sub
-
         Public Sub ImageAttributesDialog()
             Dim image As Image = Images.GetItem()
             If image Is Nothing Then Return
@@ -477,7 +436,6 @@ Namespace TXTextControl
             image.OwnLine = ownLine.Checked
             NoteChange()
         End Sub
-
         Public Sub TableFormatDialog()
             Dim border As NumericUpDown = SearchDialog.Number(CDec(TableBorder), 6)
             border.DecimalPlaces = 1
@@ -486,17 +444,11 @@ Namespace TXTextControl
             TableBorder = CSng(border.Value)
             NoteChange()
         End Sub
-
         Private Function ToMm(ByVal pixels As Integer) As Decimal
-            Using g As Graphics = CreateGraphics()
-                Return Math.Round(CDec(pixels * 25.4 / g.DpiX), 1)
-            End Using
+            Return Math.Round(CDec(pixels * 25.4 / Dpi()), 1)
         End Function
-
         Private Function ToPixels(ByVal mm As Decimal) As Integer
-            Using g As Graphics = CreateGraphics()
-                Return CInt(mm / 25.4D * CDec(g.DpiX))
-            End Using
+            Return CInt(mm / 25.4D * CDec(Dpi()))
         End Function
 #End Region
 

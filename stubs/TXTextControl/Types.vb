@@ -79,7 +79,6 @@ Namespace TXTextControl
     Public Class Selection
         Private ReadOnly tc As TextControl
         Private ReadOnly hf As HeaderFooter
-
         Friend Sub New(ByVal owner As TextControl)
             tc = owner
         End Sub
@@ -87,7 +86,6 @@ Namespace TXTextControl
             hf = footer
             tc = footer.Owner
         End Sub
-
         ''' <summary>Setting it moves the caret there (an empty selection).</summary>
         Public Property Start As Integer
             Get
@@ -102,7 +100,6 @@ Namespace TXTextControl
                 End If
             End Set
         End Property
-
         ''' <summary>-1 selects to the end of the text.</summary>
         Public Property Length As Integer
             Get
@@ -116,7 +113,6 @@ Namespace TXTextControl
                 End If
             End Set
         End Property
-
         ''' <summary>Setting it replaces the selection; the caret ends right after the new text.</summary>
         Public Property Text As String
             Get
@@ -133,7 +129,6 @@ Namespace TXTextControl
                 End If
             End Set
         End Property
-
         Public ReadOnly Property SectionFormat As SectionFormat
             Get
                 Return New SectionFormat(tc)
@@ -159,34 +154,21 @@ Namespace TXTextControl
         End Property
     End Class
 
-    ''' <summary>The one section of the document; it holds the footer, if the document has one.</summary>
-    Public Class SectionCollection
-        Private ReadOnly tc As TextControl
-        Friend Sub New(ByVal owner As TextControl)
-            tc = owner
-        End Sub
-        Public Function GetItem() As Section
-            Return New Section(tc)
-        End Function
-    End Class
-
+    ''' <summary>The document's one section: TextControl.Sections, the section it gives and the
+    ''' section's headers and footers are all this object.</summary>
     Public Class Section
         Private ReadOnly tc As TextControl
         Friend Sub New(ByVal owner As TextControl)
             tc = owner
         End Sub
-        Public ReadOnly Property HeadersAndFooters As HeaderFooterCollection
+        Public Function GetItem() As Section
+            Return Me
+        End Function
+        Public ReadOnly Property HeadersAndFooters As Section
             Get
-                Return New HeaderFooterCollection(tc)
+                Return Me
             End Get
         End Property
-    End Class
-
-    Public Class HeaderFooterCollection
-        Private ReadOnly tc As TextControl
-        Friend Sub New(ByVal owner As TextControl)
-            tc = owner
-        End Sub
         ''' <summary>The footer (read from the RTF's \footer group), or Nothing.</summary>
         Public Function GetItem(ByVal type As HeaderFooterType) As HeaderFooter
             Return tc.Footer
@@ -199,19 +181,16 @@ Namespace TXTextControl
         Friend Text As String
         Friend SelStart, SelLength As Integer
         Private ReadOnly sel As Selection
-
         Friend Sub New(ByVal tc As TextControl, ByVal footerText As String)
             Owner = tc
             Text = footerText
             sel = New Selection(Me)
         End Sub
-
         Public ReadOnly Property Selection As Selection
             Get
                 Return sel
             End Get
         End Property
-
         ''' <summary>Selects the first hit at or after start; returns its index or -1.</summary>
         Public Function Find(ByVal searchText As String, ByVal start As Integer, ByVal options As FindOptions) As Integer
             Dim i As Integer = Text.IndexOf(searchText, Math.Min(start, Text.Length), TextControl.Comparison(options))
