@@ -288,6 +288,16 @@ Namespace TXTextControl
                 SelectedText = CStr(data.GetData(DataFormats.UnicodeText))
             End If
         End Sub
+        ''' <summary>Mono's RichTextBox can fail to paint a selection after some edits: the view
+        ''' is then painted again without it.</summary>
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            Try
+                MyBase.WndProc(m)
+            Catch ex As IndexOutOfRangeException When m.Msg = &HF
+                Me.Select(SelectionStart, 0)
+                Invalidate()
+            End Try
+        End Sub
         ''' <summary>The editing keys go through the control's own clipboard and undo.</summary>
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             Select Case keyData
