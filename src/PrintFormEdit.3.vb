@@ -2152,8 +2152,8 @@ Partial Public Class PrintFormEdit
 
         ElseIf Mainform.Gebäudekosten = 0 And Mainform.Anlagenkosten > 0 Then
             ' Plant only: the table ends after 15 years. Years 1 to 15 get the escalated costs,
-            ' with A and K set to the plant capital cost. The loops further down clear W, We, He,
-            ' N and K for years 16 to 30, and B for all 30 years.
+            ' with A and K set to the plant capital cost and N blank. The loops further down clear
+            ' W, We, He, A, N and K for years 16 to 30, and B for all 30 years.
             Dim SP_Best3 As Integer
             Dim i3 As Integer
             Dim j3 As Integer
@@ -2171,6 +2171,7 @@ Partial Public Class PrintFormEdit
                 ' carry the same amount in these years.
                 Replace_All_2(TextControlPrintFormEdit, "#BW_A" & spb3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
                 Replace_All_2(TextControlPrintFormEdit, "#BW_K" & spb3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & spb3.ToString & "#", "", True)
             Next
 
             ' Years 16 to 30 lie outside the plant-only horizon. The listed rows are cleared so
@@ -2180,6 +2181,7 @@ Partial Public Class PrintFormEdit
                 Replace_All_2(TextControlPrintFormEdit, "#BW_W" & spb3.ToString & "#", "", True)
                 Replace_All_2(TextControlPrintFormEdit, "#BW_We" & spb3.ToString & "#", "", True)
                 Replace_All_2(TextControlPrintFormEdit, "#BW_He" & spb3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & spb3.ToString & "#", "", True)
                 Replace_All_2(TextControlPrintFormEdit, "#BW_N" & spb3.ToString & "#", "", True)
                 Replace_All_2(TextControlPrintFormEdit, "#BW_K" & spb3.ToString & "#", "", True)
             Next
