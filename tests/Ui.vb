@@ -30,11 +30,28 @@ Public Module Ui
                                       started.Set()
                                       Application.Run()
                                   End Sub)
+            AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf Beenden
             uiThread.SetApartmentState(ApartmentState.STA)
             uiThread.IsBackground = True
             uiThread.Start()
         End SyncLock
         started.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the UI thread before the test domain is unloaded, its forms disposed, so that no paint
+    ''' or finaliser of theirs runs while the domain goes.
+    ''' </summary>
+    Private Sub Beenden(ByVal sender As Object, ByVal e As EventArgs)
+        If uiThread Is Nothing OrElse Not uiThread.IsAlive Then Return
+        marshal.BeginInvoke(New MethodInvoker(Sub()
+                                                  dialogTimer.Stop()
+                                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                      f.Dispose()
+                                                  Next
+                                                  Application.ExitThread()
+                                              End Sub))
+        uiThread.Join(10000)
     End Sub
 
     ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
