@@ -64,6 +64,11 @@ Public Module Ui
                                              Catch ex As Exception
                                                  failure = ex
                                              End Try
+                                             ' Finalisers run now, while this thread waits: under Mono,
+                                             ' libgdiplus frees fonts there and must not race the window
+                                             ' thread's use of fontconfig.
+                                             GC.Collect()
+                                             GC.WaitForPendingFinalizers()
                                          End Sub))
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
     End Sub
