@@ -21,9 +21,7 @@ Public Class AnlageTests
 
     ''' <summary>Datei › Neu, answering its save prompt with No if it asks.</summary>
     Private Shared Sub Neu(ByVal f As Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
+        Ui.Neu(f)
         f.TabControl1.SelectedIndex = 0
     End Sub
 

@@ -10,13 +10,6 @@ Public Class BerichtTests
     Private Const Aktualisiert As String = "Bericht wird nach Bestätigung aktualisiert."
     Private Const NurVorschau As String = "Mit Energieprofil Light ist nur eine Druckvorschau möglich!"
 
-    ''' <summary>Datei › Neu, answering its save prompt with No if it asks.</summary>
-    Private Shared Sub Neu(ByVal f As Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
-    End Sub
-
     ''' <summary>Selects a tab, answering the demo notice of tabs 6 and 7.</summary>
     Private Shared Sub Tab(ByVal f As Mainform, ByVal index As Integer)
         If f.TabControl1.SelectedIndex = index Then Return

@@ -8,13 +8,6 @@ Public Class BewertungTests
 
     Private Const Demohinweis As String = "Dies ist eine Demoversion mit eingeschränkten Funktionen!"
 
-    ''' <summary>Datei › Neu, answering its save prompt with No if it asks.</summary>
-    Private Shared Sub Neu(ByVal f As Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
-    End Sub
-
     ''' <summary>Tab 6 (its demo notice answered) with the given area's radio button clicked.</summary>
     Private Shared Sub Bereich(ByVal f As Mainform, ByVal knopf As RadioButton)
         If f.TabControl1.SelectedIndex <> 6 Then

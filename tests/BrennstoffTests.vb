@@ -13,13 +13,6 @@ Public Class BrennstoffTests
         End Get
     End Property
 
-    ''' <summary>Datei › Neu, answering its save prompt with No if it asks.</summary>
-    Private Shared Sub Neu(ByVal f As Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
-    End Sub
-
     Private Shared Function Euro(ByVal wert As Double) As String
         Return wert.ToString("N0") & " Euro"
     End Function

@@ -12,35 +12,10 @@ Public Class GebaeudeTests
         Return Double.Parse(l.Text.Split(" "c)(0))
     End Function
 
-    ''' <summary>Datei › Neu, answering its save prompt with No if it asks.</summary>
-    Friend Shared Sub Neu(ByVal f As Energieprofil.Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
-    End Sub
-
     ''' <summary>A user's click on a check box (CheckBox has no PerformClick).</summary>
     Friend Shared Sub Klick(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
-
-    ''' <summary>
-    ''' Answers Mono's file dialog: types the path into its name box and presses Open/Save. A save
-    ''' prompt before it is answered with No.
-    ''' </summary>
-    Private Shared Function Datei(ByVal pfad As String) As Func(Of Form, Boolean)
-        Return Function(d As Form) As Boolean
-                   If Ui.MessageText(d) IsNot Nothing Then
-                       d.DialogResult = DialogResult.No
-                       Return True
-                   End If
-                   Dim dlg = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                   Dim feld = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
-                   CType(feld("fileNameComboBox"), ComboBox).Text = pfad
-                   CType(feld("openSaveButton"), Button).PerformClick()
-                   Return True
-               End Function
-    End Function
 
     <Fact>
     Public Sub Projektangaben_stehen_im_Kopf_und_bleiben_im_Projekt()

@@ -12,7 +12,7 @@ Public Class ImportTests
     End Function
 
     Private Shared Sub Importieren(ByVal f As Energieprofil.Mainform, ByVal pfad As String)
-        Ui.Answer(ProjektdateiTests.Datei(pfad))
+        Ui.Answer(Datei(pfad))
         Ui.Answer(DialogResult.OK)
         f.MenuItemImporttool_Start.PerformClick()
     End Sub
@@ -23,7 +23,7 @@ Public Class ImportTests
         Dim pfad As String = Nothing
         Try
             Ui.Run(Sub()
-                       ProjektdateiTests.Neu(f)
+                       Neu(f)
                        Dim qhStandard = f.LabelBauteilQhWert.Text
                        ' The rows the import reads, filled from the new project, a few of them changed.
                        Dim z As New Dictionary(Of Integer, Object) From {
@@ -82,9 +82,9 @@ Public Class ImportTests
         Dim eda = Path.ChangeExtension(pfad, ".eda")
         Try
             Ui.Run(Sub()
-                       ProjektdateiTests.Neu(f)
+                       Neu(f)
                        f.TextBoxProjektName.Text = "Gespeichert"
-                       Ui.Answer(ProjektdateiTests.Datei(eda))
+                       Ui.Answer(Datei(eda))
                        f.MenuItemSpeicherunter.PerformClick()
                        ' Saved, so no prompt: the import starts a new project, then refuses the file.
                        Importieren(f, pfad)

@@ -4,26 +4,6 @@ Public Class ProjektdateiTests
 
     Private Const Frage As String = "Änderungen am aktuellen Projekt speichern"
 
-    ''' <summary>Answers Mono's file dialog (CommonDialog.DialogForm) with the given file name.</summary>
-    Friend Shared Function Datei(ByVal pfad As String) As Func(Of Form, Boolean)
-        Return Function(form)
-                   Dim owner = form.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
-                   If owner Is Nothing Then Return False
-                   Dim dialog = owner.GetValue(form)
-                   Dim feld = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-                   CType(feld("fileNameComboBox"), ComboBox).Text = pfad
-                   CType(feld("openSaveButton"), Button).PerformClick()
-                   Return True
-               End Function
-    End Function
-
-    ''' <summary>Datei › Neues Projekt, a change prompt answered No; on the UI thread.</summary>
-    Friend Shared Sub Neu(ByVal f As Energieprofil.Mainform)
-        Ui.Answer(DialogResult.No)
-        f.MenuItemNeu.PerformClick()
-        Ui.Reset()
-    End Sub
-
     Private Shared Function Feld(ByVal f As Object, ByVal name As String) As Object
         Return GetType(Energieprofil.Mainform).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function

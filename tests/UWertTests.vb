@@ -15,7 +15,7 @@ Public Class UWertTests
             {1958, {1.4D, 1D}}, {1968, {1.4D, 1D}}, {1969, {1D, 1D}}, {1979, {0.8D, 0.8D}},
             {1984, {0.6D, 0.6D}}, {1994, {0.6D, 0.6D}}, {1995, {0.5D, 0.6D}}}
         Ui.Run(Sub()
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                    For Each jahr In tabelle
                        f.NumGrunddatenBaujahr.Value = jahr.Key
                        Assert.Equal(jahr.Value, {f.NumericUpDownAWUWert.Value, f.NumericUpDownKDUWert.Value})
@@ -27,7 +27,7 @@ Public Class UWertTests
                    Assert.Equal(2.1D, f.NumericUpDownSDUWert.Value)
                    f.ComboBoxOGDKonstruktion.SelectedIndex = 1
                    Assert.Equal(0.8D, f.NumericUpDownOGDUWert.Value)
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                End Sub)
     End Sub
 
@@ -35,7 +35,7 @@ Public Class UWertTests
     Public Sub Nachdaemmung_als_Reihenwiderstand_auf_ihrem_Flaechenanteil()
         Dim f = Ui.Hauptfenster()
         Ui.Run(Sub()
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                    ' U0 = 1,0 (solid wall, 1975); d cm at λ = 0,04 on a share p:
                    ' U = p / (1/U0 + d/100/0,04) + (1 − p) × U0.
                    f.NumericUpDownAWNachtragDicke.Value = 10
@@ -51,7 +51,7 @@ Public Class UWertTests
                    f.NumericUpDownKDNachtragAnteil.Value = 100
                    Assert.Equal(1 / 3.5, CDbl(f.NumericUpDownKDUWert.Value), 6)
                    Assert.True(GebaeudeTests.Wert(f.LabelBauteilQhWert) < qh)
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                End Sub)
     End Sub
 
@@ -59,7 +59,7 @@ Public Class UWertTests
     Public Sub Eigener_U_Wert_sperrt_die_Nachdaemmung_und_bestimmt_den_Status()
         Dim f = Ui.Hauptfenster()
         Ui.Run(Sub()
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                    Assert.Equal("U-Werte aus Typologie", f.Uwertstatus)
                    f.NumericUpDownAWNachtragDicke.Value = 10
                    f.NumericUpDownAWNachtragAnteil.Value = 50
@@ -78,7 +78,7 @@ Public Class UWertTests
                    Next
                    f.ComboBoxFEKonstruktion.SelectedIndex = 11
                    Assert.Equal("U-Werte aus eigenen Angaben", f.Uwertstatus)
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                End Sub)
     End Sub
 
@@ -86,7 +86,7 @@ Public Class UWertTests
     Public Sub Fensterkatalog_setzt_U_und_g_frei_definierbare_behalten_den_U_Wert()
         Dim f = Ui.Hauptfenster()
         Ui.Run(Sub()
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                    ' Catalogue windows fix U and g; the headings 0 and 8 move on to the next entry.
                    f.ComboBoxFEKonstruktion.SelectedIndex = 0
                    Assert.Equal(1, f.ComboBoxFEKonstruktion.SelectedIndex)
@@ -103,7 +103,7 @@ Public Class UWertTests
                    f.NumericUpDownFEUWert.Value = 0.7D
                    Assert.Equal({0.7D, 0.5D}, {f.NumericUpDownFEUWert.Value, CDec(f.TextBoxFEgwert.Text)})
                    Assert.True(GebaeudeTests.Wert(f.LabelBauteilQhWert) < qh)
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                End Sub)
     End Sub
 
@@ -114,7 +114,7 @@ Public Class UWertTests
                                 f.NumericUpDownKDUWert.Value, f.NumericUpDownKWUWert.Value, f.NumericUpDownBPUWert.Value,
                                 f.NumericUpDownFEUWert.Value, CDec(GebaeudeTests.Wert(f.LabelBauteilQhWert))}
         Ui.Run(Sub()
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                    f.NumGrunddatenBaujahr.Value = 1952
                    f.NumericUpDownOGDNachtragDicke.Value = 12
                    f.NumericUpDownOGDNachtragAnteil.Value = 60
@@ -125,7 +125,7 @@ Public Class UWertTests
                    Assert.Equal(stand2014, stand())
                    ' Doors: 2,9 W/m²K under EnEV 2009, 1,8 under EnEV 2014.
                    Assert.Equal(2.9, f.enev_utu)
-                   GebaeudeTests.Neu(f)
+                   Neu(f)
                End Sub)
     End Sub
 

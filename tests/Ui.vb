@@ -96,6 +96,33 @@ Public Module Ui
                    End Function)
     End Function
 
+    ''' <summary>Datei › Neu, answering its save prompt with No if it asks; on the UI thread.</summary>
+    Public Sub Neu(ByVal f As Energieprofil.Mainform)
+        Answer(DialogResult.No)
+        f.MenuItemNeu.PerformClick()
+        Reset()
+    End Sub
+
+    ''' <summary>
+    ''' An answer for Mono's file dialog: types the path into its name box and presses Open/Save.
+    ''' A save prompt before it is answered with No.
+    ''' </summary>
+    Public Function Datei(ByVal pfad As String) As Func(Of Form, Boolean)
+        Return Function(d As Form) As Boolean
+                   If MessageText(d) IsNot Nothing Then
+                       d.DialogResult = DialogResult.No
+                       Return True
+                   End If
+                   Dim owner = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   If owner Is Nothing Then Return False
+                   Dim dlg = owner.GetValue(d)
+                   Dim feld = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
+                   CType(feld("fileNameComboBox"), ComboBox).Text = pfad
+                   CType(feld("openSaveButton"), Button).PerformClick()
+                   Return True
+               End Function
+    End Function
+
     ''' <summary>Answers the next modal box with the given result (message boxes and dialogs).</summary>
     Public Sub Answer(ByVal result As DialogResult)
         Answer(Function(f)
