@@ -243,14 +243,14 @@ Partial Public Class Mainform
             Try
                 myStream = openFileDialog1.OpenFile()
 
-                strFileName = openFileDialog1.FileName
-
                 If (Not (myStream Is Nothing)) Then
 
                     ' Das Projekt laden
                     Dim myFormatter As New BinaryFormatter()
                     myProjektkonfig = CType(myFormatter.Deserialize(myStream), LoanClass.Loan)
                     myStream.Close()
+
+                    strFileName = openFileDialog1.FileName
 
                     ' Das Projekt in die Eingabemaske laden
                     Projekt_Einstellung_laden()

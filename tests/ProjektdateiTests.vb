@@ -82,6 +82,35 @@ Public Class ProjektdateiTests
     End Sub
 
     <Fact>
+    Public Sub Nach_abgewiesenem_Oeffnen_speichert_Speichern_in_die_Projektdatei()
+        Dim f = Ui.Hauptfenster()
+        Dim haus = TempDatei(".eda")
+        Dim notiz = TempDatei(".eda")
+        File.WriteAllText(notiz, "Notiz")
+        Try
+            Ui.Run(Sub()
+                       Neu(f)
+                       Ui.Answer(Datei(haus))
+                       f.MenuItemSpeicherunter.PerformClick()
+                       Dim gespeichert = File.ReadAllBytes(haus)
+                       Ui.Answer(Datei(notiz))
+                       Ui.Answer(DialogResult.OK)
+                       f.MenuItemÖffnen.PerformClick()
+                       Assert.StartsWith("Kann die gewählte Datei nicht öffnen!", Ui.Shown.Single())
+                       f.NumGrunddatenBaujahr.Value = 1965
+                       f.MenuItemSpeichern.PerformClick()
+                       Assert.Equal("Notiz", File.ReadAllText(notiz))
+                       Assert.NotEqual(gespeichert, File.ReadAllBytes(haus))
+                       Assert.Equal(Convert.ToBase64String(File.ReadAllBytes(haus)), Feld(f, "StartWerte"))
+                       Neu(f)
+                   End Sub)
+        Finally
+            File.Delete(haus)
+            File.Delete(notiz)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Kommandozeile_oeffnet_die_Projektdatei_beim_Start()
         Dim f = Ui.Hauptfenster()
         Dim pfad = TempDatei(".eda")
