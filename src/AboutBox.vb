@@ -20,12 +20,12 @@ Public NotInheritable Class AboutBox
         Mainform.Enabled = True
         Close()
         ' Close does not end this handler, so the page still opens after the dialog is gone.
-        System.Diagnostics.Process.Start("http://www.produktseite.example")
+        Process.Start("http://www.produktseite.example")
     End Sub
     Private Sub LabelMailText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelMailText.Click
         Mainform.Enabled = True
         Close()
-        System.Diagnostics.Process.Start("mailto:info@musterbuero.example")
+        Process.Start("mailto:info@musterbuero.example")
     End Sub
 
     ''' <summary>

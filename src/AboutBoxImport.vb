@@ -29,13 +29,13 @@ Public NotInheritable Class AboutBoxImport
     Private Sub LabelHomepage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelHomepage.Click
         Mainform.Enabled = True
         Me.Close()
-        System.Diagnostics.Process.Start("http://www.produkt-seite.example")
+        Process.Start("http://www.produkt-seite.example")
     End Sub
 
     Private Sub LabelMailanfrage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelMailanfrage.Click
         Mainform.Enabled = True
         Me.Close()
-        System.Diagnostics.Process.Start("mailto:info@beispiel-buero.example")
+        Process.Start("mailto:info@beispiel-buero.example")
     End Sub
 
     ''' <summary>

@@ -22,26 +22,64 @@ Public Class InfoTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Dokument_oeffnet_ueber_GetExecApp_oder_meldet_fehlenden_Betrachter()
-        Dim f = Ui.Hauptfenster()
-        Assert.True(File.Exists(Path.Combine(Application.StartupPath, "Handbuch", "Nutzerhandbuch.pdf")))
+    ''' <summary>
+    ''' Runs the action on the UI thread with a recording xdg-open first on PATH and returns what
+    ''' it was handed.
+    ''' </summary>
+    Private Shared Function Geoeffnet(ByVal action As Action) As String
+        Dim ordner = Path.Combine(Path.GetTempPath(), "energieprofil-" & Guid.NewGuid().ToString("N"))
+        Dim protokoll = Path.Combine(ordner, "protokoll")
+        Dim xdgOpen = Path.Combine(ordner, "xdg-open")
         Dim pfad = Environment.GetEnvironmentVariable("PATH")
+        Directory.CreateDirectory(ordner)
+        Try
+            File.WriteAllText(xdgOpen, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & protokoll & ".neu"" && mv """ & protokoll & ".neu"" """ & protokoll & """" & vbLf)
+            System.Diagnostics.Process.Start("chmod", "+x " & xdgOpen).WaitForExit()
+            Environment.SetEnvironmentVariable("PATH", ordner & ":" & pfad)
+            Try
+                Ui.Run(action)
+            Finally
+                Environment.SetEnvironmentVariable("PATH", pfad)
+            End Try
+            Dim bis = DateTime.Now.AddSeconds(10)
+            While Not File.Exists(protokoll) AndAlso DateTime.Now < bis
+                Threading.Thread.Sleep(50)
+            End While
+            Return File.ReadAllText(protokoll)
+        Finally
+            Directory.Delete(ordner, True)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub Dokument_geht_an_xdg_open_ohne_Betrachter_kommt_die_Meldung()
+        Dim f = Ui.Hauptfenster()
+        Dim handbuch = Path.Combine(Application.StartupPath, "Handbuch", "Nutzerhandbuch.pdf")
+        Assert.True(File.Exists(handbuch))
         Ui.Reset()
+        Assert.Equal(handbuch, Geoeffnet(Sub() f.MenuItemHandbuch.PerformClick()))
+        Assert.True(f.Visible)
+        Assert.Empty(Ui.Shown)
+        Dim pfad = Environment.GetEnvironmentVariable("PATH")
         Ui.Run(Sub()
-                   ' This machine opens files with xdg-open, where it is installed.
-                   Dim betrachter = f.GetExecApp("temp.pdf")
-                   Assert.Equal(File.Exists("/usr/bin/xdg-open"), betrachter.Contains("/xdg-open"))
                    Try
                        Environment.SetEnvironmentVariable("PATH", "/nirgends")
-                       Assert.Equal("", f.GetExecApp("temp.pdf"))
                        Ui.Answer(DialogResult.OK)
                        f.MenuItemHandbuch.PerformClick()
                    Finally
                        Environment.SetEnvironmentVariable("PATH", pfad)
                    End Try
-                   Assert.Contains(Ui.Shown, Function(t) t.StartsWith("Das Dokument kann nicht angezeigt werden!"))
+                   Assert.Contains(Ui.Shown, Function(t) t.StartsWith("Das Dokument kann nicht angezeigt werden!" & vbLf & vbLf & "Es ist kein Programm zur Anzeige von PDF-Dateien"))
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Homepage_geht_an_xdg_open()
+        Dim f = Ui.Hauptfenster()
+        Ui.Reset()
+        Assert.Equal("http://www.hersteller-homepage.example", Geoeffnet(Sub() f.MenuItemZurHomepage.PerformClick()))
+        Assert.True(f.Visible)
+        Assert.Empty(Ui.Shown)
     End Sub
 
     <Fact>
