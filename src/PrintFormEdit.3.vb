@@ -682,7 +682,7 @@ Partial Public Class PrintFormEdit
             'Fläche
             Replace_All_2(TextControlPrintFormEdit, "#FBP#", BPm2.ToString("N2") & " m²", True)
             'Konstruktion und A/R Wert
-            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxFDKonstruktion.SelectedItem, True)
+            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxBPKonstruktion.SelectedItem, True)
             Replace_All_2(TextControlPrintFormEdit, "#KBPm#", "", True)
             'U Wert Bestand
             Replace_All_2(TextControlPrintFormEdit, "#UBP#", UBP.ToString("N2") & " W/m²K", True)
@@ -818,7 +818,7 @@ Partial Public Class PrintFormEdit
             'Fläche
             Replace_All_2(TextControlPrintFormEdit, "#FBP#", BPm2.ToString("N2") & " m²", True)
             'Konstruktion und A/R Wert
-            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxFDKonstruktion.SelectedItem, True)
+            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxBPKonstruktion.SelectedItem, True)
             Replace_All_2(TextControlPrintFormEdit, "#KBPm#", "", True)
             'U Wert Bestand
             Replace_All_2(TextControlPrintFormEdit, "#UBP#", UBP.ToString("N2") & " W/m²K", True)
@@ -859,7 +859,7 @@ Partial Public Class PrintFormEdit
             'Fläche
             Replace_All_2(TextControlPrintFormEdit, "#FBP#", BPm2.ToString("N2") & " m²", True)
             'Konstruktion und A/R Wert
-            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxFDKonstruktion.SelectedItem, True)
+            Replace_All_2(TextControlPrintFormEdit, "#KBP#", Mainform.ComboBoxBPKonstruktion.SelectedItem, True)
             Replace_All_2(TextControlPrintFormEdit, "#KBPm#", "", True)
             'U Wert Bestand
             Replace_All_2(TextControlPrintFormEdit, "#UBP#", UBP.ToString("N2") & " W/m²K", True)

@@ -207,8 +207,9 @@ Partial Class PrintFormEdit
         '
         Me.ToolStripPrintFormEdit.Dock = System.Windows.Forms.DockStyle.None
         Me.ToolStripPrintFormEdit.Enabled = False
+        Me.ToolStripPrintFormEdit.Stretch = True
         Me.ToolStripPrintFormEdit.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripButton, Me.ÖffnenToolStripButton, Me.ToolStripSeparator10, Me.SpeichernToolStripButton, Me.SpeichernAsToolStripButton, Me.PDFToolStripButton, Me.DruckenToolStripButton, Me.SeiteEinrichtenToolStripButton, Me.toolStripSeparator, Me.AusschneidenToolStripButton, Me.KopierenToolStripButton, Me.EinfügenToolStripButton, Me.toolStripSeparator1, Me.UndoToolStripButton, Me.RedoToolStripButton, Me.ToolStripSeparator2, Me.PageBreakToolStripButton, Me.SelectAllToolStripButton, Me.FindToolStripButton, Me.ReplaceToolStripButton, Me.ToolStripSeparator9, Me.FontDialogToolStripButton, Me.AbsatzDialogToolStripButton, Me.TabDialogToolStripButton, Me.NumberDialogToolStripButton, Me.ToolStripSeparator3, Me.TableToolStripDropDownButton, Me.GrafikToolStripDropDownButton})
-        Me.ToolStripPrintFormEdit.Location = New System.Drawing.Point(3, 0)
+        Me.ToolStripPrintFormEdit.Location = New System.Drawing.Point(0, 0)
         Me.ToolStripPrintFormEdit.Name = "ToolStripPrintFormEdit"
         Me.ToolStripPrintFormEdit.Size = New System.Drawing.Size(1002, 25)
         Me.ToolStripPrintFormEdit.TabIndex = 0

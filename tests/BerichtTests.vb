@@ -58,6 +58,8 @@ Public Class BerichtTests
                        Neu(f)
                        f.TextBoxObjektStrasse.Text = "Lindenweg 7"
                        f.TextBoxObjektOrt.Text = "12345 Musterstadt"
+                       f.ComboBoxBPKonstruktion.SelectedItem = "leicht"
+                       f.ComboBoxFDKonstruktion.SelectedItem = "massiv"
                        Tab(f, 7)
                        f.RadioButtonDetailbericht.PerformClick()
                        Assert.Equal("Vorschau", f.ButtonDruckvorschau.Text)
@@ -68,8 +70,9 @@ Public Class BerichtTests
                        Assert.False(f.Enabled)
                        Dim tc = b.TextControlPrintFormEdit
                        Dim text = tc.Text
-                       ' With no costs the code leaves the economics group as it stands.
-                       Assert.Empty(Platzhalter(text).Where(Function(p) Not p.StartsWith("#BW_")))
+                       Assert.Empty(Platzhalter(text))
+                       ' The floor slab's construction, not the flat roof's.
+                       Assert.Contains("KBP: leicht" & vbLf, text)
                        Assert.Contains("Gebäudebaujahr: " & f.NumGrunddatenBaujahr.Value.ToString() & vbLf, text)
                        Assert.Contains("Projekt: " & f.TextBoxProjektName.Text & vbLf, text)
                        ' A scale and a rating icon stand where their placeholders stood.
@@ -79,6 +82,14 @@ Public Class BerichtTests
                        Next
                        Dim fuss = tc.Sections.GetItem().HeadersAndFooters.GetItem(TXTextControl.HeaderFooterType.Footer)
                        Assert.Equal("Objekt: Lindenweg 7, 12345 Musterstadt", fuss.Selection.Text)
+                       b.Close()
+                       ' A new project's two checks leave no placeholder either.
+                       For Each k In {f.RadioButtonGebäudeCheck, f.RadioButtonEnergieCheck}
+                           k.PerformClick()
+                           b = Vorschau(f.ButtonDruckvorschau)
+                           Assert.Empty(Platzhalter(b.TextControlPrintFormEdit.Text))
+                           b.Close()
+                       Next
                    Finally
                        Aufräumen(f)
                    End Try
@@ -142,6 +153,12 @@ Public Class BerichtTests
                        Dim tc = b.TextControlPrintFormEdit
                        Assert.Equal(TXTextControl.EditMode.ReadAndSelect, tc.EditMode)
                        Assert.False(b.ToolStripPrintFormEdit.Enabled)
+                       ' Every toolbar item lies within the window or in the strip's overflow.
+                       Dim leiste = b.ToolStripPrintFormEdit
+                       Assert.InRange(leiste.PointToScreen(New Point(leiste.Width, 0)).X, 0, b.PointToScreen(New Point(b.ClientSize.Width, 0)).X)
+                       For Each item As ToolStripItem In leiste.Items
+                           Assert.True(item.IsOnOverflow OrElse (item.Placement = ToolStripItemPlacement.Main AndAlso item.Bounds.Right <= leiste.Width), item.Text)
+                       Next
                        Assert.False(b.ButtonBarPrintFormEdit.Visible)
                        Dim vorher = tc.Text
                        tc.Select(vorher.IndexOf("Projekt:"), 8)
