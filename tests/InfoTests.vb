@@ -22,6 +22,17 @@ Public Class InfoTests
                End Sub)
     End Sub
 
+    ''' <summary>Runs the action on the UI thread with PATH set to pfad.</summary>
+    Private Shared Sub MitPfad(ByVal pfad As String, ByVal action As Action)
+        Dim vorher = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", pfad)
+        Try
+            Ui.Run(action)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", vorher)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Runs the action on the UI thread with a recording xdg-open first on PATH and returns what
     ''' it was handed.
@@ -30,17 +41,11 @@ Public Class InfoTests
         Dim ordner = Path.Combine(Path.GetTempPath(), "energieprofil-" & Guid.NewGuid().ToString("N"))
         Dim protokoll = Path.Combine(ordner, "protokoll")
         Dim xdgOpen = Path.Combine(ordner, "xdg-open")
-        Dim pfad = Environment.GetEnvironmentVariable("PATH")
         Directory.CreateDirectory(ordner)
         Try
             File.WriteAllText(xdgOpen, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & protokoll & ".neu"" && mv """ & protokoll & ".neu"" """ & protokoll & """" & vbLf)
             System.Diagnostics.Process.Start("chmod", "+x " & xdgOpen).WaitForExit()
-            Environment.SetEnvironmentVariable("PATH", ordner & ":" & pfad)
-            Try
-                Ui.Run(action)
-            Finally
-                Environment.SetEnvironmentVariable("PATH", pfad)
-            End Try
+            MitPfad(ordner & ":" & Environment.GetEnvironmentVariable("PATH"), action)
             Dim bis = DateTime.Now.AddSeconds(10)
             While Not File.Exists(protokoll) AndAlso DateTime.Now < bis
                 Threading.Thread.Sleep(50)
@@ -60,17 +65,11 @@ Public Class InfoTests
         Assert.Equal(handbuch, Geoeffnet(Sub() f.MenuItemHandbuch.PerformClick()))
         Assert.True(f.Visible)
         Assert.Empty(Ui.Shown)
-        Dim pfad = Environment.GetEnvironmentVariable("PATH")
-        Ui.Run(Sub()
-                   Try
-                       Environment.SetEnvironmentVariable("PATH", "/nirgends")
-                       Ui.Answer(DialogResult.OK)
-                       f.MenuItemHandbuch.PerformClick()
-                   Finally
-                       Environment.SetEnvironmentVariable("PATH", pfad)
-                   End Try
-                   Assert.Contains(Ui.Shown, Function(t) t.StartsWith("Das Dokument kann nicht angezeigt werden!" & vbLf & vbLf & "Es ist kein Programm zur Anzeige von PDF-Dateien"))
-               End Sub)
+        MitPfad("/nirgends", Sub()
+                                 Ui.Answer(DialogResult.OK)
+                                 f.MenuItemHandbuch.PerformClick()
+                             End Sub)
+        Assert.Contains(Ui.Shown, Function(t) t.StartsWith("Das Dokument kann nicht angezeigt werden!" & vbLf & vbLf & "Es ist kein Programm zur Anzeige von PDF-Dateien"))
     End Sub
 
     <Fact>
