@@ -16,30 +16,30 @@ Partial Public Class Mainform
         If System.IO.File.Exists([file]) Then
             ' Encoding.Default is the system ANSI code page. The file must be saved in that code
             ' page for umlauts in names and addresses to come through.
-            Dim objReader As New StreamReader([file], System.Text.Encoding.Default)
-            ' erste Zeile enthält Überschriften
-            line = objReader.ReadLine
-            ' The header line supplies the column names. For an empty file ReadLine returns
-            ' Nothing and Split throws, and this method catches nothing itself.
-            columns = line.Split(";")
-            ' Spaltennamen eintragen
-            For i = 0 To columns.Count - 1
-                Dim column As New DataGridViewTextBoxColumn
-                ' Name für Spalte
-                column.Name = columns(i)
-                ' Überschrift für Spalte
-                column.HeaderText = columns(i)
-                DataGridView1.Columns.Add(column)
-            Next
-            ' EigenschaftenListe mit Wert einlesen
-            Do While objReader.Peek <> -1
+            Using objReader As New StreamReader([file], System.Text.Encoding.Default)
+                ' erste Zeile enthält Überschriften
                 line = objReader.ReadLine
+                ' The header line supplies the column names. For an empty file ReadLine returns
+                ' Nothing and Split throws, and this method catches nothing itself.
                 columns = line.Split(";")
-                ' Each data line becomes one row, with its fields filled into the columns in
-                ' header order.
-                DataGridView1.Rows.Add(columns)
-            Loop
-            objReader.Close()
+                ' Spaltennamen eintragen
+                For i = 0 To columns.Count - 1
+                    Dim column As New DataGridViewTextBoxColumn
+                    ' Name für Spalte
+                    column.Name = columns(i)
+                    ' Überschrift für Spalte
+                    column.HeaderText = columns(i)
+                    DataGridView1.Columns.Add(column)
+                Next
+                ' EigenschaftenListe mit Wert einlesen
+                Do While objReader.Peek <> -1
+                    line = objReader.ReadLine
+                    columns = line.Split(";")
+                    ' Each data line becomes one row, with its fields filled into the columns in
+                    ' header order.
+                    DataGridView1.Rows.Add(columns)
+                Loop
+            End Using
         End If
     End Sub
     ' gesammelte Daten an Controls übergeben
