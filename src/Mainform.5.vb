@@ -44,9 +44,8 @@ Partial Public Class Mainform
         NumGrunddatenWohnfläche.Value = myProjektkonfig.Wohnfläche
         ' A project saved without a room height falls back to 2,45.
         If myProjektkonfig.Raumhöhe = "" Then
-            ' The string is converted with the current culture, so the comma is read as a decimal
-            ' separator only under a culture that uses one.
-            NumGrunddatenRaumhöhe.Value = "2,45"
+            ' The default is a decimal literal, so it does not depend on the current culture.
+            NumGrunddatenRaumhöhe.Value = 2.45D
         Else
             NumGrunddatenRaumhöhe.Value = myProjektkonfig.Raumhöhe
         End If
