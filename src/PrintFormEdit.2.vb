@@ -51,7 +51,7 @@ Partial Public Class PrintFormEdit
 
         ' Creating a new report starts with an empty editor and loads no template. PDF export is
         ' disabled in this mode.
-        If Mainform.RadioButtonBerichtErstellen.Checked = True Then
+        If Mainform.RadioButtonBerichtErstellen.Checked = True AndAlso Mainform.Drucken_Wirtschaft <> 1 AndAlso Mainform.Drucken_Wirtschaft <> 2 Then
             ToolStripPrintFormEdit.Enabled = True
             RulerBarVerticalPrintFormEdit.Visible = True
             RulerBarHorizontalPrintFormEdit.Visible = True
@@ -70,6 +70,7 @@ Partial Public Class PrintFormEdit
             ' File.Exists returns False for an empty or Nothing path, so an unset myfile ends in
             ' error 201.
             If System.IO.File.Exists(CStr(myfile)) Then
+                Dim cursorHidden As Boolean = False
                 Try
 
                     TextControlPrintFormEdit.Load(myfile, TXTextControl.StreamType.RichTextFormat)
@@ -80,10 +81,12 @@ Partial Public Class PrintFormEdit
                     ' They are shown again only after Platzhalter_ersetzen_2 returns.
                     TextControlPrintFormEdit.Visible = False 'erst mal cursor ausblenden das auch alles zu sehen ist 
                     Cursor.Hide()
+                    cursorHidden = True
 
                     Call Platzhalter_ersetzen_2()
                     TextControlPrintFormEdit.Visible = True
                     Cursor.Show()
+                    cursorHidden = False
 
 
                     ' Editing is unlocked only when the code on Mainform matches the stored
@@ -112,6 +115,9 @@ Partial Public Class PrintFormEdit
                     TextControlPrintFormEdit.ClearUndo()
                     Contentunterschied = "nein"
                 Catch ex As Exception
+                    If cursorHidden Then
+                        Cursor.Show()
+                    End If
                     MessageBox.Show("Fehler 200 - Inkompatible Datei (" & myfile & ") ! Fehlermeldung: " & ex.Message & vbCrLf & vbCrLf & "Das Textprogramm wird beendet!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' onlyview is set so that closing from inside Load skips the save prompt.
                     onlyview = True
@@ -168,7 +174,9 @@ Partial Public Class PrintFormEdit
                 End If
             End If
         End If
-        ' This runs on every closing attempt, whatever e.Cancel ends up as.
-        Mainform.Enabled = True
+        ' Mainform is enabled again only when the close goes ahead.
+        If Not e.Cancel Then
+            Mainform.Enabled = True
+        End If
     End Sub
 End Class

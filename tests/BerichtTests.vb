@@ -133,6 +133,12 @@ Public Class BerichtTests
                            Assert.Empty(Platzhalter(b.TextControlPrintFormEdit.Text))
                            b.Close()
                        Next
+                       ' Bericht erstellen, left checked on the Berichte tab, does not take over.
+                       f.RadioButtonBerichtErstellen.Checked = True
+                       Dim w = Vorschau(f.ButtonDruckWirtschaft)
+                       Assert.Equal("Druckvorschau", w.Text)
+                       Assert.Empty(Platzhalter(w.TextControlPrintFormEdit.Text))
+                       Assert.Contains(f.Massnahmenkosten.ToString("N0"), w.TextControlPrintFormEdit.Text)
                    Finally
                        Aufräumen(f)
                    End Try
