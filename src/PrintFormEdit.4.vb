@@ -6,8 +6,8 @@ Partial Public Class PrintFormEdit
 #Region "Replace Dialog"
 
     ''' <summary>
-    ''' Replaces every occurrence of word in the main text with replacement. ignoreCase only affects
-    ''' how hits are located; selecting them always uses a case-sensitive Find.
+    ''' Replaces every occurrence of word in the main text with replacement. ignoreCase affects both
+    ''' how hits are located and how Find selects them.
     ''' </summary>
     Public Shared Sub Replace_All_2(ByVal Txtext As TXTextControl.TextControl, ByVal word As String, ByVal replacement As String, ByVal ignoreCase As Boolean)
         ' New Integer() is 0, so the first search starts at the beginning of the text.
@@ -19,11 +19,11 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    ' Find starts at position 0 with MatchCase, so the text replaced is the first
-                    ' case-sensitive match in the whole document. This is not necessarily the hit
-                    ' found at index.
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    ' Find starts at the hit found at index, without MatchCase, so that hit is the
+                    ' one replaced, and the search goes on after the replacement.
+                    Txtext.Find(word, index, CType(0, FindOptions))
                     Txtext.Selection.Text = replacement
+                    index += replacement.Length
                 End If
 
             Loop While Not index = -1
@@ -32,8 +32,9 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, index, FindOptions.MatchCase)
                     Txtext.Selection.Text = replacement
+                    index += replacement.Length
                 End If
 
             Loop While Not index = -1
@@ -55,7 +56,7 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, 0, CType(0, FindOptions))
                     ' Clearing the selection first leaves Selection.Start where the placeholder
                     ' began, and the image is anchored there.
                     Txtext.Selection.Text = ""
@@ -98,8 +99,9 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Selection.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, index, CType(0, FindOptions))
                     Txtext.Selection.Text = replacement
+                    index += replacement.Length
                 End If
 
             Loop While Not index = -1
@@ -120,7 +122,7 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, 0, CType(0, FindOptions))
 
 
                     Txtext.Selection.Text = replacement
@@ -163,7 +165,7 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, 0, CType(0, FindOptions))
 
 
                     Txtext.Selection.Text = replacement
@@ -202,7 +204,7 @@ Partial Public Class PrintFormEdit
                 index = Txtext.Text.IndexOf(word, index, StringComparison.InvariantCultureIgnoreCase)
 
                 If Not index = -1 Then
-                    Txtext.Find(word, 0, FindOptions.MatchCase)
+                    Txtext.Find(word, 0, CType(0, FindOptions))
 
 
                     Txtext.Selection.Text = replacement
@@ -351,8 +353,8 @@ Partial Public Class PrintFormEdit
 #Region "Custom File Open Dialog"
 
     ''' <summary>
-    ''' Loads an RTF file chosen by the user. The extension is compared against ".rtf" exactly, so a
-    ''' file ending in ".RTF" is rejected with a message.
+    ''' Loads an RTF file chosen by the user. The extension is compared against ".rtf" without
+    ''' regard to case; other extensions are rejected with a message.
     ''' </summary>
     Public Sub CustomDialog_FileOpen()
 
@@ -368,7 +370,7 @@ Partial Public Class PrintFormEdit
 
         If ofdDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim type As String = IO.Path.GetExtension(ofdDialog.FileName)
-            If type = ".rtf" Then
+            If type.Equals(".rtf", StringComparison.OrdinalIgnoreCase) Then
                 Try
                     TextControlPrintFormEdit.Load(ofdDialog.FileName, TXTextControl.StreamType.RichTextFormat, ls)
                     ' Name and stream type come from the LoadSettings filled in by Load. A later
@@ -468,7 +470,7 @@ Partial Public Class PrintFormEdit
         'if the user clicks the save button
         If sfdDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim type As String = IO.Path.GetExtension(sfdDialog.FileName)
-            If type = ".rtf" Then
+            If type.Equals(".rtf", StringComparison.OrdinalIgnoreCase) Then
                 TextControlPrintFormEdit.Save(sfdDialog.FileName, TXTextControl.StreamType.RichTextFormat, ss)
                 ' Name and type are taken from SaveSettings, so later saves go to the new file.
                 DocumentFileName = ss.SavedFile
@@ -557,7 +559,10 @@ Partial Public Class PrintFormEdit
 
         ' 1440 / DpiX, rounded to Integer on assignment: 15 at 96 DPI, 12 at 120 DPI, 10 at 144
         ' DPI.
-        Dim hundertACHTzigtel As Integer = 1440 / (TextControlPrintFormEdit.CreateGraphics.DpiX)
+        Dim hundertACHTzigtel As Integer
+        Using g As System.Drawing.Graphics = TextControlPrintFormEdit.CreateGraphics
+            hundertACHTzigtel = 1440 / (g.DpiX)
+        End Using
 
 
         ' The form feed replaces any selected text.
