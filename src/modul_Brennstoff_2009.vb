@@ -126,12 +126,13 @@ Module modul_Brennstoff_2009
             Mainform.Kosten_Hzg = My.Settings.pKostenStrom
         End If
 
-        ' Sonne sets no price from My.Settings, unlike every other fuel in this table.
+        ' Sonne costs nothing, so its price is 0 rather than a value from My.Settings.
         If Mainform.Brennstoff_hzg = "Sonne" Then
             Mainform.fp_hzg = 0.0
             Mainform.co2faktor_hzg = 0
             Mainform.heizwert_hzg = 1.0
             Mainform.einheit_hzg = "kWh"
+            Mainform.Kosten_Hzg = 0
         End If
         ' Runs after every branch so the price unit always matches the unit just chosen, e.g.
         ' "Liter" gives "€/Liter". If no branch matched, einheit_hzg still holds the previous
@@ -259,6 +260,7 @@ Module modul_Brennstoff_2009
             Mainform.co2faktor_ww = 0
             Mainform.heizwert_ww = 1.0
             Mainform.einheit_ww = "kWh"
+            Mainform.Kosten_Ww = 0
         End If
 
         ' Built from einheit_ww after the Ifs. The order matters because the unit is only final
@@ -433,6 +435,7 @@ Module modul_Brennstoff_2009
             Mainform.co2faktor_hzg_mod = 0
             Mainform.heizwert_hzg_mod = 1.0
             Mainform.einheit_hzg_mod = "kWh"
+            Mainform.Kosten_Hzg_mod = 0
         End If
         ' Rebuilt from einheit_hzg_mod on every call, even when no fuel branch matched.
         Mainform.Kosten_Hzg_Einheit_mod = "€/" & Mainform.einheit_hzg_mod
@@ -555,6 +558,7 @@ Module modul_Brennstoff_2009
             Mainform.co2faktor_ww_mod = 0
             Mainform.heizwert_ww_mod = 1.0
             Mainform.einheit_ww_mod = "kWh"
+            Mainform.Kosten_Ww_mod = 0
         End If
 
         ' Rebuilt from einheit_ww_mod after the fuel branches, for the same reason as in the other
