@@ -134,6 +134,7 @@ Module modul_Brennstoff_2014
             Mainform.co2faktor_hzg = 0
             Mainform.heizwert_hzg = 1
             Mainform.einheit_hzg = "kWh"
+            Mainform.Kosten_Hzg = 0
         End If
 
         ' The unit labels are built after the lookup so that they follow whichever unit was just
@@ -257,6 +258,7 @@ Module modul_Brennstoff_2014
             Mainform.co2faktor_ww = 0
             Mainform.heizwert_ww = 1
             Mainform.einheit_ww = "kWh"
+            Mainform.Kosten_Ww = 0
         End If
 
         ' As with heating, these labels are derived from einheit_ww after the lookup, so a new
@@ -397,6 +399,7 @@ Module modul_Brennstoff_2014
             Mainform.co2faktor_hzg_mod = 0
             Mainform.heizwert_hzg_mod = 1
             Mainform.einheit_hzg_mod = "kWh"
+            Mainform.Kosten_Hzg_mod = 0
         End If
 
         ' These labels are built from einheit_hzg_mod, not einheit_hzg, so the current and
@@ -517,6 +520,7 @@ Module modul_Brennstoff_2014
             Mainform.co2faktor_ww_mod = 0
             Mainform.heizwert_ww_mod = 1
             Mainform.einheit_ww_mod = "kWh"
+            Mainform.Kosten_Ww_mod = 0
         End If
 
         ' These labels are derived from einheit_ww_mod after the lookup, just as in the other
