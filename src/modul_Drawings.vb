@@ -9,6 +9,12 @@ Module modul_Drawings
     ''' </summary>
     Public pos1 As Integer, pos2 As Integer
 
+    Private Sub DisposeAll(ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            If item IsNot Nothing Then item.Dispose()
+        Next
+    End Sub
+
     ''' <summary>
     ''' Places the marker for qhm2 on a scale where 250 kWh/m² fills the 500-pixel bar, two pixels
     ''' per unit, then draws the single-value scale. The clamps, the factor and the separator
@@ -110,7 +116,10 @@ Module modul_Drawings
         g.DrawString("200", newFont2, newBrush2, 390, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQh.Image
         Mainform.PictureBoxSkalaSingleQh.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         ' The PictureBox keeps the bitmap. Clearing this local reference does not dispose it.
         bmp = Nothing
         ' Disposing the Graphics releases only the drawing surface. The bitmap it drew on stays
@@ -202,7 +211,10 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQe.Image
         Mainform.PictureBoxSkalaSingleQe.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -284,7 +296,10 @@ Module modul_Drawings
         g.DrawString("1,3", newFont2, newBrush2, 391, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegHzg.Image
         Mainform.PictureBoxSkalaSingleegHzg.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
     End Sub
@@ -363,7 +378,10 @@ Module modul_Drawings
         g.DrawString("1,4", newFont2, newBrush2, 391, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegWw.Image
         Mainform.PictureBoxSkalaSingleegWw.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -442,7 +460,10 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQp.Image
         Mainform.PictureBoxSkalaSingleQp.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -522,7 +543,10 @@ Module modul_Drawings
         g.DrawString("2,25", newFont2, newBrush2, 370, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleep.Image
         Mainform.PictureBoxSkalaSingleep.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -605,7 +629,10 @@ Module modul_Drawings
         g.DrawString("100", newFont2, newBrush2, 390, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleCo2.Image
         Mainform.PictureBoxSkalaSingleCo2.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -681,7 +708,10 @@ Module modul_Drawings
         g.DrawString("1,31", newFont2, newBrush2, 337, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlHzg.Image
         Mainform.PictureBoxSkalaSingleKennzahlHzg.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -757,7 +787,10 @@ Module modul_Drawings
         g.DrawString("1,45", newFont2, newBrush2, 279, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlWw.Image
         Mainform.PictureBoxSkalaSingleKennzahlWw.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -769,7 +802,7 @@ Module modul_Drawings
     ''' </summary>
     Public Sub Skala_Liter_Haus()
 
-        If Endenergie_Wärme / (Aw * 10) > 450 Then
+        If Endenergie_Wärme / (Aw * 10) > 50 Then
             pos1 = 500
         ElseIf Endenergie_Wärme / (Aw * 10) < 1.45 Then
             ' 1.45 would map to 14.5 pixels. Anything below is pinned at 13, which keeps the
@@ -836,7 +869,10 @@ Module modul_Drawings
         g.DrawString("40", newFont2, newBrush2, 392, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleLiterHaus.Image
         Mainform.PictureBoxSkalaSingleLiterHaus.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(bmTank, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -906,6 +942,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_psd, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 15, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -916,6 +953,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_2, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 15, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -923,6 +961,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_psd, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 15, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
             ' The planned icon is drawn after the current one, so it lies on top where they
@@ -930,6 +969,7 @@ Module modul_Drawings
             Dim bmHaus2 As Bitmap = New Bitmap(My.Resources.haus_mod, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus2, pos2 - 15, 0)
+            bmHaus2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -971,7 +1011,10 @@ Module modul_Drawings
 
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaQh.Image
         Mainform.PictureBoxSkalaQh.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1035,6 +1078,7 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_ist, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1043,6 +1087,7 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_2, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1051,6 +1096,7 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_ist, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1058,6 +1104,7 @@ Module modul_Drawings
             Dim bmHzg2 As Bitmap = New Bitmap(My.Resources.tank_mod, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg2, pos2 - 11, 0)
+            bmHzg2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
 
@@ -1099,7 +1146,10 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaQe.Image
         Mainform.PictureBoxSkalaQe.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1163,6 +1213,7 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1170,6 +1221,7 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_2, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1177,12 +1229,14 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHzg2 As Bitmap = New Bitmap(My.Resources.hzg_mod, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg2, pos2 - 13, 0)
+            bmHzg2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1223,7 +1277,10 @@ Module modul_Drawings
         g.DrawString("1,3", newFont2, newBrush2, 391, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaegHzg.Image
         Mainform.PictureBoxSkalaegHzg.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
     End Sub
@@ -1283,6 +1340,7 @@ Module modul_Drawings
             Dim bmWW As Bitmap = New Bitmap(My.Resources.ww_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmWW, pos1 - 13, 0)
+            bmWW.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1290,6 +1348,7 @@ Module modul_Drawings
             Dim bmWW As Bitmap = New Bitmap(My.Resources.ww_2, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmWW, pos1 - 13, 0)
+            bmWW.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1297,12 +1356,14 @@ Module modul_Drawings
             Dim bmWW As Bitmap = New Bitmap(My.Resources.ww_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmWW, pos1 - 13, 0)
+            bmWW.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmWW2 As Bitmap = New Bitmap(My.Resources.ww_mod, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmWW2, pos2 - 13, 0)
+            bmWW2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1340,7 +1401,10 @@ Module modul_Drawings
         g.DrawString("1,4", newFont2, newBrush2, 391, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaegWw.Image
         Mainform.PictureBoxSkalaegWw.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1400,24 +1464,28 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_psd, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 14, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 And Primärenergiem2 = Primärenergiem2_mod Then
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_2, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 14, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 Then
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.haus_psd, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 14, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHaus2 As Bitmap = New Bitmap(My.Resources.haus_mod, 30, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus2, pos2 - 14, 0)
+            bmHaus2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1455,7 +1523,10 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaQp.Image
         Mainform.PictureBoxSkalaQp.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1517,12 +1588,14 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 And Anlagenaufwandszahl = Anlagenaufwandszahl_mod Then
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_2, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 Then
@@ -1530,12 +1603,14 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 13, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHzg2 As Bitmap = New Bitmap(My.Resources.hzg_mod, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg2, pos2 - 13, 0)
+            bmHzg2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
 
@@ -1574,7 +1649,10 @@ Module modul_Drawings
         g.DrawString("2,25", newFont2, newBrush2, 370, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaep.Image
         Mainform.PictureBoxSkalaep.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1634,6 +1712,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.co2_psd, 14, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 3, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1641,12 +1720,14 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.co2_2, 14, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 3, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 Then
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.co2_psd, 14, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 3, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1654,6 +1735,7 @@ Module modul_Drawings
             Dim bmHaus2 As Bitmap = New Bitmap(My.Resources.co2_mod, 14, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus2, pos2 - 3, 0)
+            bmHaus2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1692,7 +1774,10 @@ Module modul_Drawings
         g.DrawString("100", newFont2, newBrush2, 390, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaCo2.Image
         Mainform.PictureBoxSkalaCo2.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1754,6 +1839,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1761,6 +1847,7 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.hzg_2, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
@@ -1768,12 +1855,14 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.hzg_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHaus2 As Bitmap = New Bitmap(My.Resources.hzg_mod, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus2, pos2 - 13, 0)
+            bmHaus2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1807,7 +1896,10 @@ Module modul_Drawings
         g.DrawString("1,31", newFont2, newBrush2, 337, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlHzg.Image
         Mainform.PictureBoxSkalaKennzahlHzg.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1867,24 +1959,28 @@ Module modul_Drawings
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.ww_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_ww_erz = 1 And Mainform.etwg * Mainform.fp_ww = Mainform.etwg_mod * Mainform.fp_ww_mod Then
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.ww_2, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_ww_erz = 1 Then
             Dim bmHaus As Bitmap = New Bitmap(My.Resources.ww_psd, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus, pos1 - 13, 0)
+            bmHaus.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHaus2 As Bitmap = New Bitmap(My.Resources.ww_mod, 26, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHaus2, pos2 - 13, 0)
+            bmHaus2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -1917,7 +2013,10 @@ Module modul_Drawings
         g.DrawString("1,45", newFont2, newBrush2, 279, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlWw.Image
         Mainform.PictureBoxSkalaKennzahlWw.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -1937,7 +2036,7 @@ Module modul_Drawings
             Mainform.LabelErgebnismLiterHaus.Text = "Neu: " & (Endenergie_Wärme_mod / (Aw * 10)).ToString("N1") & " Liter Heizöl pro m² Wohnfläche"
         End If
 
-        If Endenergie_Wärme / (Aw * 10) > 450 Then
+        If Endenergie_Wärme / (Aw * 10) > 50 Then
             pos1 = 500
         ElseIf Endenergie_Wärme / (Aw * 10) < 1.45 Then
             pos1 = 13
@@ -1946,7 +2045,7 @@ Module modul_Drawings
         End If
 
         ' pos2 uses ten pixels per unit and the same clamps as pos1.
-        If Endenergie_Wärme_mod / (Aw * 10) > 450 Then
+        If Endenergie_Wärme_mod / (Aw * 10) > 50 Then
             pos2 = 500
         ElseIf Endenergie_Wärme_mod / (Aw * 10) < 1.45 Then
             pos2 = 13
@@ -1975,24 +2074,28 @@ Module modul_Drawings
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_ist, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 And Endenergie_Wärme = Endenergie_Wärme_mod Then
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_2, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
         ElseIf Mainform.modstatus_geb = 1 Then
             Dim bmHzg As Bitmap = New Bitmap(My.Resources.tank_ist, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg, pos1 - 11, 0)
+            bmHzg.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos1, 36, pos1, 59)
 
             Dim bmHzg2 As Bitmap = New Bitmap(My.Resources.tank_mod, 23, 34)
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.DrawImage(bmHzg2, pos2 - 11, 0)
+            bmHzg2.Dispose()
             'zeichnen
             g.DrawLine(Pens.DarkBlue, pos2, 36, pos2, 59)
         End If
@@ -2030,7 +2133,10 @@ Module modul_Drawings
         g.DrawString("40", newFont2, newBrush2, 392, 62, newPointF)
 
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaLiterHaus.Image
         Mainform.PictureBoxSkalaLiterHaus.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
         bmp = Nothing
         g.Dispose()
 
@@ -2067,6 +2173,7 @@ Module modul_Drawings
             Dim olpntStringFormat As New StringFormat()
             ' N0 rounds the amount to whole Euro using the current culture's separators.
             g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, olpntStringFormat)
+            DisposeAll(grad, newFont, newBrush, olpntStringFormat)
 
 
         ElseIf Heizkosten_Wärme > Heizkosten_Wärme_mod Then
@@ -2092,6 +2199,7 @@ Module modul_Drawings
             Dim newBrush2 As New SolidBrush(Color.Black)
             Dim newPointF As New StringFormat()
             g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, (400 * (Heizkosten_Wärme_mod / Heizkosten_Wärme)) + 10, 43, newPointF)
+            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
 
         ElseIf Heizkosten_Wärme < Heizkosten_Wärme_mod Then
             ' The planned cost is higher, so the planned bar is the 400-pixel reference and the
@@ -2115,6 +2223,7 @@ Module modul_Drawings
             Dim newBrush2 As New SolidBrush(Color.Black)
             Dim newPointF As New StringFormat()
             g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newPointF)
+            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
 
         Else
             ' Equal costs: both bars at full width, with both amounts at x = 410.
@@ -2137,9 +2246,13 @@ Module modul_Drawings
             Dim newBrush2 As New SolidBrush(Color.Black)
             Dim newPointF As New StringFormat()
             g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newPointF)
+            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
         End If
         'assign the bitmap to the PictureBox.Image property
+        Dim oldImage As Image = Mainform.PictureBoxSkalaHeizkosten.Image
         Mainform.PictureBoxSkalaHeizkosten.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        backgroundBrush.Dispose()
         bmp = Nothing
         g.Dispose()
 

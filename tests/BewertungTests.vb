@@ -70,6 +70,14 @@ Public Class BewertungTests
                        ' The plant is unchanged: no modernised figure on the Anlage scales.
                        Assert.Equal("Ist: " & f.eg.ToString("N2"), f.LabelErgebnisHzgeg.Text)
                        Assert.Equal("", f.LabelErgebnismHzgeg.Text)
+
+                       ' Own areas with a large outer wall: above 50 litres of heating oil per m²,
+                       ' the marker stands at the end of the 500-pixel bar.
+                       Ui.Answer(DialogResult.OK)
+                       GebaeudeTests.Klick(f.CheckBoxBauteilflächeIwu)
+                       f.NumAWFläche.Value = 2000
+                       Assert.InRange(modul_Anlagenbewertung.Endenergie_Wärme / (modul_HP_Verfahren.Aw * 10), 50.0, 450.0)
+                       Assert.Equal({500}, Marken(f.PictureBoxSkalaSingleLiterHaus.Image).ToArray())
                    Finally
                        Neu(f)
                    End Try
