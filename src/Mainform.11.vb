@@ -161,7 +161,7 @@ Partial Public Class Mainform
             ' Holds the extension, not the path. The filter does not stop the user typing another
             ' file name, so the extension is checked again.
             Dim Pfad As String = Path.GetExtension(open_dialog.FileName)
-            If Pfad = ".rtf" Then
+            If Pfad.Equals(".rtf", StringComparison.OrdinalIgnoreCase) Then
                 ' myfile is set before Show, so the template path is already in place when the
                 ' form opens.
                 PrintFormEdit.myfile = open_dialog.FileName
