@@ -1,6 +1,6 @@
 Public Class ImportTests
 
-    ''' <summary>A CSV as Mainform.12.vb reads it: a header line, then row r of the grid in line r + 2, value in column 1.</summary>
+    ''' <summary>A CSV as Mainform.ImportUndKennwerte.vb reads it: a header line, then row r of the grid in line r + 2, value in column 1.</summary>
     Private Shared Function Csv(ByVal zeilen As Dictionary(Of Integer, Object)) As String
         Dim pfad = Path.Combine(Path.GetTempPath(), "energieprofil-" & Guid.NewGuid().ToString("N") & ".csv")
         Dim text As New System.Text.StringBuilder("Feld;Wert" & vbCrLf)
