@@ -2038,10 +2038,6 @@ Partial Public Class PrintFormEdit
         Dim SP_Best As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim k As Integer
-        Dim jahr_a As Integer
-        Dim jahr_b As Integer
-        Dim spb As Integer
         Dim sp_zaehler As Integer
 
         ' Three cases decide which rows of the 30-year table are filled. The first has envelope
@@ -2051,59 +2047,52 @@ Partial Public Class PrintFormEdit
         If Mainform.Gebäudekosten > 0 And Mainform.Anlagenkosten > 0 Then
             SP_Best = 30
             For sp_zaehler = 1 To SP_Best
-                spb = sp_zaehler
                 ' Year n multiplies the current cost by (1 + p/100)^n, so year 1 already carries
                 ' one increase. Example: 2,000 € at 3 % gives 2,060.00 in year 1 and 2,000 × 1.03²
                 ' = 2,121.80 in year 2.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & spb.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & spb.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & sp_zaehler.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & sp_zaehler.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler).ToString("N2"), True)
                 ' The difference is escalated with the same factor as the two rows above, so each
                 ' year's He value equals that year's W value minus its We value. Example: 2,060.00
                 ' − 1,545.00 = 515.00 for year 1 at 3 %, starting from 2,000 and 1,500.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & spb.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & sp_zaehler.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler).ToString("N2"), True)
                 ' The envelope capital cost is one constant annual amount, written unchanged into
                 ' every year from 1 to 30.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & spb.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & sp_zaehler.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
             Next
             ' The plant capital cost covers years 1 to 15, and the Nachtrag amount covers years 16
             ' to 30. The split is fixed: the first loops end at SP_Best − 15 and the later ones
             ' start at the literal 16. With SP_Best = 30 both halves are 15 years. Changing
             ' SP_Best moves the end of the table but not the split point.
             For i = 1 To (SP_Best - 15)
-                jahr_a = i
-                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & jahr_a.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & i.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
             Next
 
             ' Clears A in years 16 to 30, so that in any year only one of the A and N rows carries
             ' a value.
             For j = 16 To (SP_Best)
-                jahr_b = j
-                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & jahr_b.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & j.ToString & "#", "", True)
             Next
             ' N is blank in years 1 to 15. This mirrors the A row above, which is blank in years
             ' 16 to 30.
             For i = 1 To (SP_Best - 15)
-                jahr_a = i
-                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & jahr_a.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & i.ToString & "#", "", True)
             Next
 
             For j = 16 To (SP_Best)
-                jahr_b = j
-                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & jahr_b.ToString & "#", Mainform.Kapitalkosten_Anlage_Nachtrag.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & j.ToString & "#", Mainform.Kapitalkosten_Anlage_Nachtrag.ToString("N2"), True)
             Next
 
             For i = 1 To (SP_Best - 15)
-                jahr_a = i
 
                 ' The year total K for years 1 to 15 is the envelope capital cost plus the plant
                 ' capital cost. Example: 800 + 1,200 = 2,000.00.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & jahr_a.ToString & "#", (Mainform.Kapitalkosten_Gebäudehülle + Mainform.Kapitalkosten_Anlage).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & i.ToString & "#", (Mainform.Kapitalkosten_Gebäudehülle + Mainform.Kapitalkosten_Anlage).ToString("N2"), True)
             Next
             For j = 16 To (SP_Best)
                 ' From year 16 the total uses the Nachtrag amount in place of the plant capital
                 ' cost, which keeps K equal to B plus whichever of A or N is filled.
-                k = j
-                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & k.ToString & "#", (Mainform.Kapitalkosten_Gebäudehülle + Mainform.Kapitalkosten_Anlage_Nachtrag).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & j.ToString & "#", (Mainform.Kapitalkosten_Gebäudehülle + Mainform.Kapitalkosten_Anlage_Nachtrag).ToString("N2"), True)
             Next
 
             ' The summary difference uses the 30-year sums here and in the envelope-only case. The
@@ -2121,23 +2110,21 @@ Partial Public Class PrintFormEdit
             ' Envelope only: all 30 years carry the escalated costs and the envelope capital cost.
             ' A and N are blank, and the year total K equals the envelope amount alone.
             Dim SP_Best2 As Integer
-            Dim spb2 As Integer
             Dim sp_zaehler2 As Integer
 
             SP_Best2 = 30
 
             For sp_zaehler2 = 1 To SP_Best2
-                spb2 = sp_zaehler2
-                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & spb2.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb2).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & spb2.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb2).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & spb2.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb2).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & spb2.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & sp_zaehler2.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler2).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & sp_zaehler2.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler2).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & sp_zaehler2.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler2).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & sp_zaehler2.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
                 ' No plant cost exists in this case, so the A and N rows are cleared for all 30
                 ' years rather than split at year 15.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & spb2.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & spb2.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & sp_zaehler2.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & sp_zaehler2.ToString & "#", "", True)
                 ' With no plant amount, the year total is the envelope capital cost by itself.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & spb2.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & sp_zaehler2.ToString & "#", Mainform.Kapitalkosten_Gebäudehülle.ToString("N2"), True)
             Next
             ' Same 30-year sums as the first case, because the envelope-only table also runs the
             ' full 30 years.
@@ -2157,38 +2144,34 @@ Partial Public Class PrintFormEdit
             Dim SP_Best3 As Integer
             Dim i3 As Integer
             Dim j3 As Integer
-            Dim spb3 As Integer
             Dim sp_zaehler3 As Integer
 
             SP_Best3 = 30
             ' SP_Best3 − 15 gives 15, which is the length of the plant-only horizon.
             For sp_zaehler3 = 1 To SP_Best3 - 15
-                spb3 = sp_zaehler3
-                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & spb3.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb3).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & spb3.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb3).ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & spb3.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ spb3).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & sp_zaehler3.ToString & "#", (Heizkosten_Wärme * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler3).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & sp_zaehler3.ToString & "#", (Heizkosten_Wärme_mod * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler3).ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & sp_zaehler3.ToString & "#", ((Heizkosten_Wärme - Heizkosten_Wärme_mod) * ((My.Settings.pKostenTeuerung / 100) + 1) ^ sp_zaehler3).ToString("N2"), True)
                 ' With no envelope cost the year total equals the plant capital cost, so A and K
                 ' carry the same amount in these years.
-                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & spb3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & spb3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & spb3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & sp_zaehler3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & sp_zaehler3.ToString & "#", Mainform.Kapitalkosten_Anlage.ToString("N2"), True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & sp_zaehler3.ToString & "#", "", True)
             Next
 
             ' Years 16 to 30 lie outside the plant-only horizon. The listed rows are cleared so
             ' their placeholders do not show in the report.
             For j3 = 16 To SP_Best3
-                spb3 = j3
-                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & spb3.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & spb3.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & spb3.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & spb3.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & spb3.ToString & "#", "", True)
-                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & spb3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_W" & j3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_We" & j3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_He" & j3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_A" & j3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_N" & j3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_K" & j3.ToString & "#", "", True)
             Next
             ' No envelope cost exists here, so B is emptied for every year of the table.
             For i3 = 1 To SP_Best3
-                spb3 = i3
-                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & spb3.ToString & "#", "", True)
+                Replace_All_2(TextControlPrintFormEdit, "#BW_B" & i3.ToString & "#", "", True)
             Next
             ' The plant-only table runs 15 years, so the summary uses the 15-year sums to match
             ' it.
