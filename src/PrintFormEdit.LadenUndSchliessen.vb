@@ -69,7 +69,7 @@ Partial Public Class PrintFormEdit
         Else
             ' File.Exists returns False for an empty or Nothing path, so an unset myfile ends in
             ' error 201.
-            If System.IO.File.Exists(CStr(myfile)) Then
+            If System.IO.File.Exists(myfile) Then
                 Dim cursorHidden As Boolean = False
                 Try
 
