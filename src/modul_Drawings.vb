@@ -94,32 +94,32 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
+        Dim newStringFormat As New StringFormat()
         ' The category names are placed by hand between the separators. Moving a separator means
         ' moving these x values as well.
-        g.DrawString("sehr gut", newFont, newBrush, 16, 43, olpntStringFormat)
-        g.DrawString("gut", newFont, newBrush, 110, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 186, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 298, 43, olpntStringFormat)
-        g.DrawString("sehr ungünstig", newFont, newBrush, 411, 43, olpntStringFormat)
+        g.DrawString("sehr gut", newFont, newBrush, 16, 43, newStringFormat)
+        g.DrawString("gut", newFont, newBrush, 110, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 186, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 298, 43, newStringFormat)
+        g.DrawString("sehr ungünstig", newFont, newBrush, 411, 43, newStringFormat)
 
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
+        Dim newStringFormat2 As New StringFormat()
         ' Each number starts about 8 pixels left of its separator, so it sits roughly centred
         ' under it at this font size. These are fixed strings and do not follow the culture used
         ' for the result labels.
-        g.DrawString("40", newFont2, newBrush2, 72, 62, newPointF)
-        g.DrawString("80", newFont2, newBrush2, 153, 62, newPointF)
-        g.DrawString("125", newFont2, newBrush2, 240, 62, newPointF)
-        g.DrawString("200", newFont2, newBrush2, 390, 62, newPointF)
+        g.DrawString("40", newFont2, newBrush2, 72, 62, newStringFormat2)
+        g.DrawString("80", newFont2, newBrush2, 153, 62, newStringFormat2)
+        g.DrawString("125", newFont2, newBrush2, 240, 62, newStringFormat2)
+        g.DrawString("200", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQh.Image
         Mainform.PictureBoxSkalaSingleQh.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         ' The PictureBox keeps the bitmap. Clearing this local reference does not dispose it.
         bmp = Nothing
         ' Disposing the Graphics releases only the drawing surface. The bitmap it drew on stays
@@ -192,29 +192,29 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 444, 40, 444, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
+        Dim newStringFormat As New StringFormat()
         ' There are six names for five separators; everything right of 400 is labelled "zu hoch".
-        g.DrawString("sehr niedrig", newFont, newBrush, 7, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 103, 43, olpntStringFormat)
-        g.DrawString("akzeptabel", newFont, newBrush, 195, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 299, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 385, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 450, 43, olpntStringFormat)
+        g.DrawString("sehr niedrig", newFont, newBrush, 7, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 103, 43, newStringFormat)
+        g.DrawString("akzeptabel", newFont, newBrush, 195, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 299, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 385, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 450, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("70", newFont2, newBrush2, 70, 62, newPointF)
-        g.DrawString("150", newFont2, newBrush2, 155, 62, newPointF)
-        g.DrawString("250", newFont2, newBrush2, 268, 62, newPointF)
-        g.DrawString("320", newFont2, newBrush2, 345, 62, newPointF)
-        g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("70", newFont2, newBrush2, 70, 62, newStringFormat2)
+        g.DrawString("150", newFont2, newBrush2, 155, 62, newStringFormat2)
+        g.DrawString("250", newFont2, newBrush2, 268, 62, newStringFormat2)
+        g.DrawString("320", newFont2, newBrush2, 345, 62, newStringFormat2)
+        g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQe.Image
         Mainform.PictureBoxSkalaSingleQe.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -279,27 +279,27 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
+        Dim newStringFormat2 As New StringFormat()
         ' "1,0" sits under the separator at 100 because 1000 * 1.0 - 900 = 100.
-        g.DrawString("1,0", newFont2, newBrush2, 91, 62, newPointF)
-        g.DrawString("1,1", newFont2, newBrush2, 191, 62, newPointF)
-        g.DrawString("1,2", newFont2, newBrush2, 291, 62, newPointF)
-        g.DrawString("1,3", newFont2, newBrush2, 391, 62, newPointF)
+        g.DrawString("1,0", newFont2, newBrush2, 91, 62, newStringFormat2)
+        g.DrawString("1,1", newFont2, newBrush2, 191, 62, newStringFormat2)
+        g.DrawString("1,2", newFont2, newBrush2, 291, 62, newStringFormat2)
+        g.DrawString("1,3", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegHzg.Image
         Mainform.PictureBoxSkalaSingleegHzg.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
     End Sub
@@ -360,28 +360,28 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
+        Dim newStringFormat2 As New StringFormat()
         ' These numbers run 0.1 higher than on the heating scale because the offset here is 1000
         ' instead of 900.
-        g.DrawString("1,1", newFont2, newBrush2, 91, 62, newPointF)
-        g.DrawString("1,2", newFont2, newBrush2, 191, 62, newPointF)
-        g.DrawString("1,3", newFont2, newBrush2, 291, 62, newPointF)
-        g.DrawString("1,4", newFont2, newBrush2, 391, 62, newPointF)
+        g.DrawString("1,1", newFont2, newBrush2, 91, 62, newStringFormat2)
+        g.DrawString("1,2", newFont2, newBrush2, 191, 62, newStringFormat2)
+        g.DrawString("1,3", newFont2, newBrush2, 291, 62, newStringFormat2)
+        g.DrawString("1,4", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegWw.Image
         Mainform.PictureBoxSkalaSingleegWw.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -444,26 +444,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 444, 40, 444, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 25, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 144, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 247, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 375, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 450, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 25, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 144, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 247, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 375, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 450, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("100", newFont2, newBrush2, 100, 62, newPointF)
-        g.DrawString("200", newFont2, newBrush2, 211, 62, newPointF)
-        g.DrawString("300", newFont2, newBrush2, 323, 62, newPointF)
-        g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("100", newFont2, newBrush2, 100, 62, newStringFormat2)
+        g.DrawString("200", newFont2, newBrush2, 211, 62, newStringFormat2)
+        g.DrawString("300", newFont2, newBrush2, 323, 62, newStringFormat2)
+        g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQp.Image
         Mainform.PictureBoxSkalaSingleQp.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -527,26 +527,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 381, 40, 381, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 11, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 110, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 195, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 310, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 419, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 11, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 110, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 195, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 310, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 419, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,0", newFont2, newBrush2, 75, 62, newPointF)
-        g.DrawString("1,4", newFont2, newBrush2, 169, 62, newPointF)
-        g.DrawString("1,8", newFont2, newBrush2, 266, 62, newPointF)
-        g.DrawString("2,25", newFont2, newBrush2, 370, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,0", newFont2, newBrush2, 75, 62, newStringFormat2)
+        g.DrawString("1,4", newFont2, newBrush2, 169, 62, newStringFormat2)
+        g.DrawString("1,8", newFont2, newBrush2, 266, 62, newStringFormat2)
+        g.DrawString("2,25", newFont2, newBrush2, 370, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleep.Image
         Mainform.PictureBoxSkalaSingleep.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -612,27 +612,27 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("25", newFont2, newBrush2, 93, 62, newPointF)
-        g.DrawString("50", newFont2, newBrush2, 193, 62, newPointF)
-        g.DrawString("75", newFont2, newBrush2, 293, 62, newPointF)
-        g.DrawString("100", newFont2, newBrush2, 390, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("25", newFont2, newBrush2, 93, 62, newStringFormat2)
+        g.DrawString("50", newFont2, newBrush2, 193, 62, newStringFormat2)
+        g.DrawString("75", newFont2, newBrush2, 293, 62, newStringFormat2)
+        g.DrawString("100", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleCo2.Image
         Mainform.PictureBoxSkalaSingleCo2.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -696,22 +696,22 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("gut", newFont, newBrush, 74, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 226, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 396, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("gut", newFont, newBrush, 74, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 226, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 396, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,20", newFont2, newBrush2, 154, 62, newPointF)
-        g.DrawString("1,31", newFont2, newBrush2, 337, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,20", newFont2, newBrush2, 154, 62, newStringFormat2)
+        g.DrawString("1,31", newFont2, newBrush2, 337, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlHzg.Image
         Mainform.PictureBoxSkalaSingleKennzahlHzg.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -775,22 +775,22 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("gut", newFont, newBrush, 59, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 185, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 368, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("gut", newFont, newBrush, 59, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 185, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 368, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,27", newFont2, newBrush2, 129, 62, newPointF)
-        g.DrawString("1,45", newFont2, newBrush2, 279, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,27", newFont2, newBrush2, 129, 62, newStringFormat2)
+        g.DrawString("1,45", newFont2, newBrush2, 279, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlWw.Image
         Mainform.PictureBoxSkalaSingleKennzahlWw.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -853,26 +853,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 19, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 130, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 232, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 428, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 19, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 130, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 232, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 428, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("10", newFont2, newBrush2, 92, 62, newPointF)
-        g.DrawString("20", newFont2, newBrush2, 192, 62, newPointF)
-        g.DrawString("30", newFont2, newBrush2, 292, 62, newPointF)
-        g.DrawString("40", newFont2, newBrush2, 392, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("10", newFont2, newBrush2, 92, 62, newStringFormat2)
+        g.DrawString("20", newFont2, newBrush2, 192, 62, newStringFormat2)
+        g.DrawString("30", newFont2, newBrush2, 292, 62, newStringFormat2)
+        g.DrawString("40", newFont2, newBrush2, 392, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaSingleLiterHaus.Image
         Mainform.PictureBoxSkalaSingleLiterHaus.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(bmTank, backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(bmTank, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -993,28 +993,28 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr gut", newFont, newBrush, 16, 43, olpntStringFormat)
-        g.DrawString("gut", newFont, newBrush, 110, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 186, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 298, 43, olpntStringFormat)
-        g.DrawString("sehr ungünstig", newFont, newBrush, 411, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr gut", newFont, newBrush, 16, 43, newStringFormat)
+        g.DrawString("gut", newFont, newBrush, 110, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 186, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 298, 43, newStringFormat)
+        g.DrawString("sehr ungünstig", newFont, newBrush, 411, 43, newStringFormat)
 
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("40", newFont2, newBrush2, 72, 62, newPointF)
-        g.DrawString("80", newFont2, newBrush2, 153, 62, newPointF)
-        g.DrawString("125", newFont2, newBrush2, 240, 62, newPointF)
-        g.DrawString("200", newFont2, newBrush2, 390, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("40", newFont2, newBrush2, 72, 62, newStringFormat2)
+        g.DrawString("80", newFont2, newBrush2, 153, 62, newStringFormat2)
+        g.DrawString("125", newFont2, newBrush2, 240, 62, newStringFormat2)
+        g.DrawString("200", newFont2, newBrush2, 390, 62, newStringFormat2)
 
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaQh.Image
         Mainform.PictureBoxSkalaQh.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1128,28 +1128,28 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 444, 40, 444, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 7, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 103, 43, olpntStringFormat)
-        g.DrawString("akzeptabel", newFont, newBrush, 195, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 299, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 385, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 450, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 7, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 103, 43, newStringFormat)
+        g.DrawString("akzeptabel", newFont, newBrush, 195, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 299, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 385, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 450, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("70", newFont2, newBrush2, 70, 62, newPointF)
-        g.DrawString("150", newFont2, newBrush2, 155, 62, newPointF)
-        g.DrawString("250", newFont2, newBrush2, 268, 62, newPointF)
-        g.DrawString("320", newFont2, newBrush2, 345, 62, newPointF)
-        g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("70", newFont2, newBrush2, 70, 62, newStringFormat2)
+        g.DrawString("150", newFont2, newBrush2, 155, 62, newStringFormat2)
+        g.DrawString("250", newFont2, newBrush2, 268, 62, newStringFormat2)
+        g.DrawString("320", newFont2, newBrush2, 345, 62, newStringFormat2)
+        g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaQe.Image
         Mainform.PictureBoxSkalaQe.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1261,26 +1261,26 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,0", newFont2, newBrush2, 91, 62, newPointF)
-        g.DrawString("1,1", newFont2, newBrush2, 191, 62, newPointF)
-        g.DrawString("1,2", newFont2, newBrush2, 291, 62, newPointF)
-        g.DrawString("1,3", newFont2, newBrush2, 391, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,0", newFont2, newBrush2, 91, 62, newStringFormat2)
+        g.DrawString("1,1", newFont2, newBrush2, 191, 62, newStringFormat2)
+        g.DrawString("1,2", newFont2, newBrush2, 291, 62, newStringFormat2)
+        g.DrawString("1,3", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaegHzg.Image
         Mainform.PictureBoxSkalaegHzg.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
     End Sub
@@ -1385,26 +1385,26 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,1", newFont2, newBrush2, 91, 62, newPointF)
-        g.DrawString("1,2", newFont2, newBrush2, 191, 62, newPointF)
-        g.DrawString("1,3", newFont2, newBrush2, 291, 62, newPointF)
-        g.DrawString("1,4", newFont2, newBrush2, 391, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,1", newFont2, newBrush2, 91, 62, newStringFormat2)
+        g.DrawString("1,2", newFont2, newBrush2, 191, 62, newStringFormat2)
+        g.DrawString("1,3", newFont2, newBrush2, 291, 62, newStringFormat2)
+        g.DrawString("1,4", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaegWw.Image
         Mainform.PictureBoxSkalaegWw.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1507,26 +1507,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 444, 40, 444, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 25, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 144, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 247, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 375, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 450, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 25, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 144, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 247, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 375, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 450, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("100", newFont2, newBrush2, 100, 62, newPointF)
-        g.DrawString("200", newFont2, newBrush2, 211, 62, newPointF)
-        g.DrawString("300", newFont2, newBrush2, 323, 62, newPointF)
-        g.DrawString("400", newFont2, newBrush2, 433, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("100", newFont2, newBrush2, 100, 62, newStringFormat2)
+        g.DrawString("200", newFont2, newBrush2, 211, 62, newStringFormat2)
+        g.DrawString("300", newFont2, newBrush2, 323, 62, newStringFormat2)
+        g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaQp.Image
         Mainform.PictureBoxSkalaQp.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1633,26 +1633,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 381, 40, 381, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 11, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 110, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 195, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 310, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 419, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 11, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 110, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 195, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 310, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 419, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,0", newFont2, newBrush2, 75, 62, newPointF)
-        g.DrawString("1,4", newFont2, newBrush2, 169, 62, newPointF)
-        g.DrawString("1,8", newFont2, newBrush2, 266, 62, newPointF)
-        g.DrawString("2,25", newFont2, newBrush2, 370, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,0", newFont2, newBrush2, 75, 62, newStringFormat2)
+        g.DrawString("1,4", newFont2, newBrush2, 169, 62, newStringFormat2)
+        g.DrawString("1,8", newFont2, newBrush2, 266, 62, newStringFormat2)
+        g.DrawString("2,25", newFont2, newBrush2, 370, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaep.Image
         Mainform.PictureBoxSkalaep.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1757,27 +1757,27 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 131, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 429, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 18, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 131, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 220, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 429, 43, newStringFormat)
 
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("25", newFont2, newBrush2, 93, 62, newPointF)
-        g.DrawString("50", newFont2, newBrush2, 193, 62, newPointF)
-        g.DrawString("75", newFont2, newBrush2, 293, 62, newPointF)
-        g.DrawString("100", newFont2, newBrush2, 390, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("25", newFont2, newBrush2, 93, 62, newStringFormat2)
+        g.DrawString("50", newFont2, newBrush2, 193, 62, newStringFormat2)
+        g.DrawString("75", newFont2, newBrush2, 293, 62, newStringFormat2)
+        g.DrawString("100", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaCo2.Image
         Mainform.PictureBoxSkalaCo2.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -1883,23 +1883,23 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("gut", newFont, newBrush, 74, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 226, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 396, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("gut", newFont, newBrush, 74, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 226, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 396, 43, newStringFormat)
 
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,20", newFont2, newBrush2, 154, 62, newPointF)
-        g.DrawString("1,31", newFont2, newBrush2, 337, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,20", newFont2, newBrush2, 154, 62, newStringFormat2)
+        g.DrawString("1,31", newFont2, newBrush2, 337, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlHzg.Image
         Mainform.PictureBoxSkalaKennzahlHzg.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -2001,22 +2001,22 @@ Module modul_Drawings
 
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("gut", newFont, newBrush, 59, 43, olpntStringFormat)
-        g.DrawString("mittelmäßig", newFont, newBrush, 185, 43, olpntStringFormat)
-        g.DrawString("ungünstig", newFont, newBrush, 368, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("gut", newFont, newBrush, 59, 43, newStringFormat)
+        g.DrawString("mittelmäßig", newFont, newBrush, 185, 43, newStringFormat)
+        g.DrawString("ungünstig", newFont, newBrush, 368, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("1,27", newFont2, newBrush2, 129, 62, newPointF)
-        g.DrawString("1,45", newFont2, newBrush2, 279, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("1,27", newFont2, newBrush2, 129, 62, newStringFormat2)
+        g.DrawString("1,45", newFont2, newBrush2, 279, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlWw.Image
         Mainform.PictureBoxSkalaKennzahlWw.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -2117,26 +2117,26 @@ Module modul_Drawings
         g.DrawLine(Pens.White, 400, 40, 400, 59)
         Dim newFont As New Font("Arial", 8)
         Dim newBrush As New SolidBrush(Color.Black)
-        Dim olpntStringFormat As New StringFormat()
-        g.DrawString("sehr niedrig", newFont, newBrush, 19, 43, olpntStringFormat)
-        g.DrawString("niedrig", newFont, newBrush, 130, 43, olpntStringFormat)
-        g.DrawString("mäßig", newFont, newBrush, 232, 43, olpntStringFormat)
-        g.DrawString("hoch", newFont, newBrush, 335, 43, olpntStringFormat)
-        g.DrawString("zu hoch", newFont, newBrush, 428, 43, olpntStringFormat)
+        Dim newStringFormat As New StringFormat()
+        g.DrawString("sehr niedrig", newFont, newBrush, 19, 43, newStringFormat)
+        g.DrawString("niedrig", newFont, newBrush, 130, 43, newStringFormat)
+        g.DrawString("mäßig", newFont, newBrush, 232, 43, newStringFormat)
+        g.DrawString("hoch", newFont, newBrush, 335, 43, newStringFormat)
+        g.DrawString("zu hoch", newFont, newBrush, 428, 43, newStringFormat)
 
         Dim newFont2 As New Font("Arial", 8)
         Dim newBrush2 As New SolidBrush(Color.Black)
-        Dim newPointF As New StringFormat()
-        g.DrawString("10", newFont2, newBrush2, 92, 62, newPointF)
-        g.DrawString("20", newFont2, newBrush2, 192, 62, newPointF)
-        g.DrawString("30", newFont2, newBrush2, 292, 62, newPointF)
-        g.DrawString("40", newFont2, newBrush2, 392, 62, newPointF)
+        Dim newStringFormat2 As New StringFormat()
+        g.DrawString("10", newFont2, newBrush2, 92, 62, newStringFormat2)
+        g.DrawString("20", newFont2, newBrush2, 192, 62, newStringFormat2)
+        g.DrawString("30", newFont2, newBrush2, 292, 62, newStringFormat2)
+        g.DrawString("40", newFont2, newBrush2, 392, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaLiterHaus.Image
         Mainform.PictureBoxSkalaLiterHaus.Image = bmp
         If oldImage IsNot Nothing Then oldImage.Dispose()
-        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, olpntStringFormat, newFont2, newBrush2, newPointF)
+        DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
 
@@ -2170,10 +2170,10 @@ Module modul_Drawings
 
             Dim newFont As New Font("Arial", 8)
             Dim newBrush As New SolidBrush(Color.Black)
-            Dim olpntStringFormat As New StringFormat()
+            Dim newStringFormat As New StringFormat()
             ' N0 rounds the amount to whole Euro using the current culture's separators.
-            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, olpntStringFormat)
-            DisposeAll(grad, newFont, newBrush, olpntStringFormat)
+            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, newStringFormat)
+            DisposeAll(grad, newFont, newBrush, newStringFormat)
 
 
         ElseIf Heizkosten_Wärme > Heizkosten_Wärme_mod Then
@@ -2185,8 +2185,8 @@ Module modul_Drawings
 
             Dim newFont As New Font("Arial", 8)
             Dim newBrush As New SolidBrush(Color.Black)
-            Dim olpntStringFormat As New StringFormat()
-            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, olpntStringFormat)
+            Dim newStringFormat As New StringFormat()
+            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, newStringFormat)
 
             ' Example: 2400 Euro now and 1800 Euro planned give 400 * 0.75 = 300 pixels, and the
             ' text starts at 310. The Double width is rounded to an Integer for the Rectangle.
@@ -2197,9 +2197,9 @@ Module modul_Drawings
 
             Dim newFont2 As New Font("Arial", 8)
             Dim newBrush2 As New SolidBrush(Color.Black)
-            Dim newPointF As New StringFormat()
-            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, (400 * (Heizkosten_Wärme_mod / Heizkosten_Wärme)) + 10, 43, newPointF)
-            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
+            Dim newStringFormat2 As New StringFormat()
+            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, (400 * (Heizkosten_Wärme_mod / Heizkosten_Wärme)) + 10, 43, newStringFormat2)
+            DisposeAll(grad, newFont, newBrush, newStringFormat, grad2, newFont2, newBrush2, newStringFormat2)
 
         ElseIf Heizkosten_Wärme < Heizkosten_Wärme_mod Then
             ' The planned cost is higher, so the planned bar is the 400-pixel reference and the
@@ -2211,8 +2211,8 @@ Module modul_Drawings
 
             Dim newFont As New Font("Arial", 8)
             Dim newBrush As New SolidBrush(Color.Black)
-            Dim olpntStringFormat As New StringFormat()
-            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, (400 * (Heizkosten_Wärme / Heizkosten_Wärme_mod)) + 10, 13, olpntStringFormat)
+            Dim newStringFormat As New StringFormat()
+            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, (400 * (Heizkosten_Wärme / Heizkosten_Wärme_mod)) + 10, 13, newStringFormat)
 
             Dim rectf2 As New Rectangle(0, 40, 400, 20)
             Dim grad2 As Brush
@@ -2221,9 +2221,9 @@ Module modul_Drawings
 
             Dim newFont2 As New Font("Arial", 8)
             Dim newBrush2 As New SolidBrush(Color.Black)
-            Dim newPointF As New StringFormat()
-            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newPointF)
-            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
+            Dim newStringFormat2 As New StringFormat()
+            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newStringFormat2)
+            DisposeAll(grad, newFont, newBrush, newStringFormat, grad2, newFont2, newBrush2, newStringFormat2)
 
         Else
             ' Equal costs: both bars at full width, with both amounts at x = 410.
@@ -2234,8 +2234,8 @@ Module modul_Drawings
 
             Dim newFont As New Font("Arial", 8)
             Dim newBrush As New SolidBrush(Color.Black)
-            Dim olpntStringFormat As New StringFormat()
-            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, olpntStringFormat)
+            Dim newStringFormat As New StringFormat()
+            g.DrawString((Heizkosten_Wärme).ToString("N0") & " Euro (Ist)", newFont, newBrush, 410, 13, newStringFormat)
 
             Dim rectf2 As New Rectangle(0, 40, 400, 20)
             Dim grad2 As Brush
@@ -2244,9 +2244,9 @@ Module modul_Drawings
 
             Dim newFont2 As New Font("Arial", 8)
             Dim newBrush2 As New SolidBrush(Color.Black)
-            Dim newPointF As New StringFormat()
-            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newPointF)
-            DisposeAll(grad, newFont, newBrush, olpntStringFormat, grad2, newFont2, newBrush2, newPointF)
+            Dim newStringFormat2 As New StringFormat()
+            g.DrawString((Heizkosten_Wärme_mod).ToString("N0") & " Euro (Neu)", newFont2, newBrush2, 410, 43, newStringFormat2)
+            DisposeAll(grad, newFont, newBrush, newStringFormat, grad2, newFont2, newBrush2, newStringFormat2)
         End If
         'assign the bitmap to the PictureBox.Image property
         Dim oldImage As Image = Mainform.PictureBoxSkalaHeizkosten.Image
