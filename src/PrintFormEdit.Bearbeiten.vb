@@ -559,9 +559,9 @@ Partial Public Class PrintFormEdit
 
         ' 1440 / DpiX, rounded to Integer on assignment: 15 at 96 DPI, 12 at 120 DPI, 10 at 144
         ' DPI.
-        Dim hundertACHTzigtel As Integer
+        Dim twipsProPixel As Integer
         Using g As System.Drawing.Graphics = TextControlPrintFormEdit.CreateGraphics
-            hundertACHTzigtel = 1440 / (g.DpiX)
+            twipsProPixel = 1440 / (g.DpiX)
         End Using
 
 
@@ -570,7 +570,7 @@ Partial Public Class PrintFormEdit
 
         ' Scrolls vertically so that the view starts above the new input position by the top
         ' margin times the factor above. The horizontal scroll position is kept.
-        TextControlPrintFormEdit.ScrollLocation = New System.Drawing.Point(TextControlPrintFormEdit.ScrollLocation.X, TextControlPrintFormEdit.InputPosition.Location.Y - TextControlPrintFormEdit.Selection.SectionFormat.PageMargins.Top * hundertACHTzigtel)
+        TextControlPrintFormEdit.ScrollLocation = New System.Drawing.Point(TextControlPrintFormEdit.ScrollLocation.X, TextControlPrintFormEdit.InputPosition.Location.Y - TextControlPrintFormEdit.Selection.SectionFormat.PageMargins.Top * twipsProPixel)
 
     End Sub
 
