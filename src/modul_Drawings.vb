@@ -9,6 +9,13 @@ Module modul_Drawings
     ''' </summary>
     Public pos1 As Integer, pos2 As Integer
 
+    ''' <summary>Shows bmp in the picture box and releases the picture it showed before.</summary>
+    Private Sub Bild_zeigen(ByVal box As PictureBox, ByVal bmp As Bitmap)
+        Dim oldImage As Image = box.Image
+        box.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+    End Sub
+
     Private Sub DisposeAll(ParamArray items() As IDisposable)
         For Each item As IDisposable In items
             If item IsNot Nothing Then item.Dispose()
@@ -116,9 +123,7 @@ Module modul_Drawings
         g.DrawString("200", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQh.Image
-        Mainform.PictureBoxSkalaSingleQh.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleQh, bmp)
         DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         ' The PictureBox keeps the bitmap. Clearing this local reference does not dispose it.
         bmp = Nothing
@@ -211,9 +216,7 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQe.Image
-        Mainform.PictureBoxSkalaSingleQe.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleQe, bmp)
         DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -296,9 +299,7 @@ Module modul_Drawings
         g.DrawString("1,3", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegHzg.Image
-        Mainform.PictureBoxSkalaSingleegHzg.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleegHzg, bmp)
         DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -378,9 +379,7 @@ Module modul_Drawings
         g.DrawString("1,4", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleegWw.Image
-        Mainform.PictureBoxSkalaSingleegWw.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleegWw, bmp)
         DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -460,9 +459,7 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleQp.Image
-        Mainform.PictureBoxSkalaSingleQp.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleQp, bmp)
         DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -543,9 +540,7 @@ Module modul_Drawings
         g.DrawString("2,25", newFont2, newBrush2, 370, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleep.Image
-        Mainform.PictureBoxSkalaSingleep.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleep, bmp)
         DisposeAll(bmHzg, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -629,9 +624,7 @@ Module modul_Drawings
         g.DrawString("100", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleCo2.Image
-        Mainform.PictureBoxSkalaSingleCo2.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleCo2, bmp)
         DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -708,9 +701,7 @@ Module modul_Drawings
         g.DrawString("1,31", newFont2, newBrush2, 337, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlHzg.Image
-        Mainform.PictureBoxSkalaSingleKennzahlHzg.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleKennzahlHzg, bmp)
         DisposeAll(bmHaus, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -787,9 +778,7 @@ Module modul_Drawings
         g.DrawString("1,45", newFont2, newBrush2, 279, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleKennzahlWw.Image
-        Mainform.PictureBoxSkalaSingleKennzahlWw.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleKennzahlWw, bmp)
         DisposeAll(bmWW, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -869,9 +858,7 @@ Module modul_Drawings
         g.DrawString("40", newFont2, newBrush2, 392, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaSingleLiterHaus.Image
-        Mainform.PictureBoxSkalaSingleLiterHaus.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaSingleLiterHaus, bmp)
         DisposeAll(bmTank, backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1011,9 +998,7 @@ Module modul_Drawings
 
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaQh.Image
-        Mainform.PictureBoxSkalaQh.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaQh, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1146,9 +1131,7 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaQe.Image
-        Mainform.PictureBoxSkalaQe.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaQe, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1277,9 +1260,7 @@ Module modul_Drawings
         g.DrawString("1,3", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaegHzg.Image
-        Mainform.PictureBoxSkalaegHzg.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaegHzg, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1401,9 +1382,7 @@ Module modul_Drawings
         g.DrawString("1,4", newFont2, newBrush2, 391, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaegWw.Image
-        Mainform.PictureBoxSkalaegWw.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaegWw, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1523,9 +1502,7 @@ Module modul_Drawings
         g.DrawString("400", newFont2, newBrush2, 433, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaQp.Image
-        Mainform.PictureBoxSkalaQp.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaQp, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1649,9 +1626,7 @@ Module modul_Drawings
         g.DrawString("2,25", newFont2, newBrush2, 370, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaep.Image
-        Mainform.PictureBoxSkalaep.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaep, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1774,9 +1749,7 @@ Module modul_Drawings
         g.DrawString("100", newFont2, newBrush2, 390, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaCo2.Image
-        Mainform.PictureBoxSkalaCo2.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaCo2, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -1896,9 +1869,7 @@ Module modul_Drawings
         g.DrawString("1,31", newFont2, newBrush2, 337, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlHzg.Image
-        Mainform.PictureBoxSkalaKennzahlHzg.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaKennzahlHzg, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -2013,9 +1984,7 @@ Module modul_Drawings
         g.DrawString("1,45", newFont2, newBrush2, 279, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaKennzahlWw.Image
-        Mainform.PictureBoxSkalaKennzahlWw.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaKennzahlWw, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -2133,9 +2102,7 @@ Module modul_Drawings
         g.DrawString("40", newFont2, newBrush2, 392, 62, newStringFormat2)
 
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaLiterHaus.Image
-        Mainform.PictureBoxSkalaLiterHaus.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaLiterHaus, bmp)
         DisposeAll(backgroundBrush, grad, grad2, newFont, newBrush, newStringFormat, newFont2, newBrush2, newStringFormat2)
         bmp = Nothing
         g.Dispose()
@@ -2249,9 +2216,7 @@ Module modul_Drawings
             DisposeAll(grad, newFont, newBrush, newStringFormat, grad2, newFont2, newBrush2, newStringFormat2)
         End If
         'assign the bitmap to the PictureBox.Image property
-        Dim oldImage As Image = Mainform.PictureBoxSkalaHeizkosten.Image
-        Mainform.PictureBoxSkalaHeizkosten.Image = bmp
-        If oldImage IsNot Nothing Then oldImage.Dispose()
+        Bild_zeigen(Mainform.PictureBoxSkalaHeizkosten, bmp)
         backgroundBrush.Dispose()
         bmp = Nothing
         g.Dispose()
