@@ -51,7 +51,7 @@ Partial Public Class PrintFormEdit
 
         ' Creating a new report starts with an empty editor and loads no template. PDF export is
         ' disabled in this mode.
-        If Mainform.RadioButtonBerichtErstellen.Checked = True AndAlso Mainform.Drucken_Wirtschaft <> 1 AndAlso Mainform.Drucken_Wirtschaft <> 2 Then
+        If Mainform.RadioButtonBerichtErstellen.Checked = True AndAlso Mainform.Drucken_Wirtschaft = 0 Then
             ToolStripPrintFormEdit.Enabled = True
             RulerBarVerticalPrintFormEdit.Visible = True
             RulerBarHorizontalPrintFormEdit.Visible = True
@@ -70,7 +70,6 @@ Partial Public Class PrintFormEdit
             ' File.Exists returns False for an empty or Nothing path, so an unset myfile ends in
             ' error 201.
             If System.IO.File.Exists(myfile) Then
-                Dim cursorHidden As Boolean = False
                 Try
 
                     TextControlPrintFormEdit.Load(myfile, TXTextControl.StreamType.RichTextFormat)
@@ -78,15 +77,16 @@ Partial Public Class PrintFormEdit
 
                     MessageBox.Show("Bericht wird nach Bestätigung aktualisiert.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The control and the cursor stay hidden while the placeholders are replaced.
-                    ' They are shown again only after Platzhalter_ersetzen_2 returns.
+                    ' The cursor comes back when Platzhalter_ersetzen_2 ends, also when it throws;
+                    ' the control only once it returns.
                     TextControlPrintFormEdit.Visible = False 'erst mal cursor ausblenden das auch alles zu sehen ist 
                     Cursor.Hide()
-                    cursorHidden = True
-
-                    Call Platzhalter_ersetzen_2()
+                    Try
+                        Call Platzhalter_ersetzen_2()
+                    Finally
+                        Cursor.Show()
+                    End Try
                     TextControlPrintFormEdit.Visible = True
-                    Cursor.Show()
-                    cursorHidden = False
 
 
                     ' Editing is unlocked only when the code on Mainform matches the stored
@@ -115,9 +115,6 @@ Partial Public Class PrintFormEdit
                     TextControlPrintFormEdit.ClearUndo()
                     Contentunterschied = "nein"
                 Catch ex As Exception
-                    If cursorHidden Then
-                        Cursor.Show()
-                    End If
                     MessageBox.Show("Fehler 200 - Inkompatible Datei (" & myfile & ") ! Fehlermeldung: " & ex.Message & vbCrLf & vbCrLf & "Das Textprogramm wird beendet!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' onlyview is set so that closing from inside Load skips the save prompt.
                     onlyview = True
