@@ -246,7 +246,7 @@ Partial Public Class Mainform
                 If (Not (myStream Is Nothing)) Then
 
                     ' Das Projekt laden
-                    Dim myFormatter As New BinaryFormatter()
+                    Dim myFormatter As New BinaryFormatter() With {.Binder = New ProjektdateiBinder()}
                     myProjektkonfig = CType(myFormatter.Deserialize(myStream), LoanClass.Loan)
                     myStream.Close()
 

@@ -387,7 +387,7 @@ Partial Public Class Mainform
             strFileName = strHomeFile
 
             mystream = New FileStream(strHomeFile, FileMode.Open)
-            myBinaryFormatter = New BinaryFormatter()
+            myBinaryFormatter = New BinaryFormatter() With {.Binder = New ProjektdateiBinder()}
             myProjektkonfig = DirectCast(myBinaryFormatter.Deserialize(mystream), LoanClass.Loan)
             mystream.Close()
 

@@ -87,6 +87,10 @@ Public Class ProjektdateiTests
         Dim haus = TempDatei(".eda")
         Dim notiz = TempDatei(".eda")
         File.WriteAllText(notiz, "Notiz")
+        Dim fremd = TempDatei(".eda")
+        Using s = File.Create(fremd)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(s, New ArrayList From {"Notiz"})
+        End Using
         Try
             Ui.Run(Sub()
                        Neu(f)
@@ -97,6 +101,12 @@ Public Class ProjektdateiTests
                        Ui.Answer(DialogResult.OK)
                        f.MenuItemÖffnen.PerformClick()
                        Assert.StartsWith("Kann die gewählte Datei nicht öffnen!", Ui.Shown.Single())
+                       ' A file that holds another object than a project: its type is refused, no such object is built.
+                       Ui.Reset()
+                       Ui.Answer(Datei(fremd))
+                       Ui.Answer(DialogResult.OK)
+                       f.MenuItemÖffnen.PerformClick()
+                       Assert.Equal("Kann die gewählte Datei nicht öffnen! Fehlermeldung: Der Typ System.Collections.ArrayList gehört nicht in eine Projektdatei.", Ui.Shown.Single())
                        f.NumGrunddatenBaujahr.Value = 1965
                        f.MenuItemSpeichern.PerformClick()
                        Assert.Equal("Notiz", File.ReadAllText(notiz))
@@ -107,6 +117,7 @@ Public Class ProjektdateiTests
         Finally
             File.Delete(haus)
             File.Delete(notiz)
+            File.Delete(fremd)
         End Try
     End Sub
 
