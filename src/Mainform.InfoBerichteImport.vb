@@ -729,9 +729,11 @@ Partial Public Class Mainform
                     'alle Angaben sichern
                     Call Dialog_Datei_speichern_unter()
                     '
-                    Call Start_Einstellung_laden()
-                    show_Berechnungsmodus()
-                    Call Import_Dialog()
+                    If strExitName = "OK" Then
+                        Call Start_Einstellung_laden()
+                        show_Berechnungsmodus()
+                        Call Import_Dialog()
+                    End If
                 ElseIf saveResult3 = DialogResult.No Then
                     'vorhandene Daten werden verworfen
                     Call Start_Einstellung_laden()

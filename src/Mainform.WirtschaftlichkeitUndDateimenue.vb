@@ -554,9 +554,12 @@ Partial Public Class Mainform
                 If myDialog = Windows.Forms.DialogResult.Yes Then
 
                     Call Dialog_Datei_speichern_unter()
-                    Call Start_Einstellung_laden()
-                    Call show_Berechnungsmodus()
-                    Call Startwerte_einfangen()
+
+                    If strExitName = "OK" Then
+                        Call Start_Einstellung_laden()
+                        Call show_Berechnungsmodus()
+                        Call Startwerte_einfangen()
+                    End If
 
                 ElseIf myDialog = Windows.Forms.DialogResult.No Then
 
@@ -617,7 +620,10 @@ Partial Public Class Mainform
                 If myDialog = Windows.Forms.DialogResult.Yes Then
 
                     Call Dialog_Datei_speichern_unter()
-                    Call Dialog_Datei_öffnen()
+
+                    If strExitName = "OK" Then
+                        Call Dialog_Datei_öffnen()
+                    End If
 
 
                 ElseIf myDialog = Windows.Forms.DialogResult.No Then

@@ -51,6 +51,16 @@ Public Class ProjektdateiTests
                        f.Close()
                        Assert.True(f.Visible)
                        Assert.Equal({Frage & ", bevor die Anwendung beendet wird?"}, Ui.Shown)
+                       ' Neu, Öffnen and the import, saving chosen, the save dialog cancelled: the project stays.
+                       For Each menü In {f.MenuItemNeu, f.MenuItemÖffnen, f.MenuItemImporttool_Start}
+                           Ui.Reset()
+                           Ui.Answer(DialogResult.Yes)
+                           Ui.Answer(DialogResult.Cancel)
+                           Ui.Answer(Datei(pfad))
+                           menü.PerformClick()
+                           Assert.Equal("Ungespeichert", f.TextBoxProjektName.Text)
+                       Next
+                       Ui.Reset()
                        Neu(f)
                    End Sub)
         Finally
